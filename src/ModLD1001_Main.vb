@@ -269,7 +269,7 @@ Module ModLD1001_Main
     Public gintPoint_Bfr As Integer = 0 '増減前ポイント　2013.08.29
 
     Public Sub main()
-
+        Application.Run(New mFrmLD1001)
     End Sub
 
     '------------------------------------------------------------------------------------------------------------------------
