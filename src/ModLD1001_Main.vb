@@ -94,6 +94,20 @@ Module ModLD1001_Main
     '2013/09/06 ﾎﾟｲﾝﾄ処理追加 <<ーー
     Public Const F店舗ＤＭ As Integer = 23
 
+    '処理区分（mint処理区分の値）
+    Public Enum Enm処理区分
+        追加処理 = 1
+        更新処理 = 2
+        再登録処理 = 9
+    End Enum
+
+    '送信顧客ファイルのデータ種別
+    Public Enum Enm送信データKind
+        通信_追加 = 1
+        通信_更新 = 2
+        通信_削除 = 3
+    End Enum
+
     'タブインデックスの定数定義
     Public Const C_会社 As Integer = 1
     Public Const C_顧客 As Integer = 2

@@ -507,7 +507,7 @@ Partial Public Class mFrmLD1001
 
         txt顧客コード.Focus()
 
-        WelvolorTextBox.WelvolorTextBox.WelvolorExitCheckSh = True
+        NnsTextBox.NnsTextBox.NnsExitCheckSh = True
 
         lbl処理区分.BringToFront()
 
