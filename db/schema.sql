@@ -156,3 +156,66 @@ CREATE TABLE ZIPMF (
   NM1 varchar(100) NOT NULL DEFAULT '',
   NM2 varchar(100) NOT NULL DEFAULT ''
 );
+
+-- 送信顧客ファイル (clsSKMF): customers queued for the other systems; KIND 1 add, 2 update, 3 delete; SNO numbers a company's queue
+CREATE TABLE SKMF (
+  KAISYA  integer NOT NULL,
+  SNO     integer NOT NULL,
+  CCD     bigint NOT NULL,
+  KIND    integer NOT NULL,
+  SETDATE integer NOT NULL DEFAULT 0,
+  SETTIME integer NOT NULL DEFAULT 0,
+  TNMTNO  integer NOT NULL DEFAULT 0,
+  PGMID   varchar(20) NOT NULL DEFAULT '',
+  PRIMARY KEY (KAISYA, SNO)
+);
+
+-- 売上履歴トレーラー (clsURTZ): one row per trailer; kind 28 = points change (DATA1 old, DATA5 new, DATA7 difference)
+CREATE TABLE URTZ (
+  KAISYA  integer NOT NULL,
+  S_DATE  integer NOT NULL,
+  TENPO   integer NOT NULL,
+  REGNO   integer NOT NULL,
+  KUBN    integer NOT NULL,
+  DENP    integer NOT NULL,
+  GYO     integer NOT NULL,
+  MSEQ    integer NOT NULL DEFAULT 0,
+  KYAKU   bigint NOT NULL DEFAULT 0,
+  CCD     bigint NOT NULL DEFAULT 0,
+  DDATE   integer NOT NULL DEFAULT 0,
+  KYKSO   integer NOT NULL DEFAULT 0,
+  UTIME   integer NOT NULL DEFAULT 0,
+  DKUBN   integer NOT NULL DEFAULT 0,
+  DATA1   numeric(15,2) NOT NULL DEFAULT 0,
+  DATA5   numeric(15,2) NOT NULL DEFAULT 0,
+  DATA7   numeric(15,2) NOT NULL DEFAULT 0,
+  TANTO   bigint NOT NULL DEFAULT 0,
+  SETDATE integer NOT NULL DEFAULT 0,
+  SETTIME integer NOT NULL DEFAULT 0,
+  TNMTNO  integer NOT NULL DEFAULT 0,
+  PGMID   varchar(20) NOT NULL DEFAULT '',
+  PRIMARY KEY (KAISYA, S_DATE, TENPO, REGNO, KUBN, DENP, GYO)
+);
+
+-- 売上合計履歴 (clsURTZ): a customer's running totals per trailer kind: count, summed DATA7, last date
+CREATE TABLE URTZG (
+  KAISYA integer NOT NULL,
+  CCD    bigint NOT NULL,
+  DKUBN  integer NOT NULL,
+  KENSU  integer NOT NULL DEFAULT 0,
+  DATA7  numeric(15,2) NOT NULL DEFAULT 0,
+  UDATE  integer NOT NULL DEFAULT 0,
+  PRIMARY KEY (KAISYA, CCD, DKUBN)
+);
+
+-- 店舗ＤＭ (MT1010): whether store TENPO sends customer KYAKU DM (DMFLG 1 = send), change stamp and staff
+CREATE TABLE TDMF (
+  KAISYA  integer NOT NULL,
+  TENPO   integer NOT NULL,
+  KYAKU   bigint NOT NULL,
+  DMFLG   integer NOT NULL DEFAULT 0,
+  KOSDATE integer NOT NULL DEFAULT 0,
+  KOSTIME integer NOT NULL DEFAULT 0,
+  UTANTO  bigint NOT NULL DEFAULT 0,
+  PRIMARY KEY (KAISYA, TENPO, KYAKU)
+);

@@ -1,3 +1,5 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' The stubs database (stubs/db.sh) as the program reaches it: a clsCommDB started from a copy of
 ''' the shipped INI folder, its connection open.
