@@ -230,7 +230,7 @@ Partial Public Class mFrmLD1001
                 .mudtKMF(0).mintPointNoR = 0
                 ' Commas are not removed here, unlike the point field, so "1,000" fails to
                 ' parse and stores 0.
-                Integer.TryParse(txt預りポイント.Text.Trim, .mudtKMF(0).mintPointNoR)
+                Integer.TryParse(Replace(txt預りポイント.Text.Trim, ",", ""), .mudtKMF(0).mintPointNoR)
             End If
             If .mbln有効(57) = True Then
                 .mudtKMF(0).mintMyCard = 0

@@ -160,7 +160,7 @@ Partial Public Class mFrmLD1001
 
             If .mbln有効(56) = True Then
                 .mudtKMF(0).mintMyCard = 0
-                Integer.TryParse(txt預りポイント.Text.Trim, .mudtKMF(0).mintPointNoR)
+                Integer.TryParse(Replace(txt預りポイント.Text.Trim, ",", ""), .mudtKMF(0).mintPointNoR)
             End If
             If .mbln有効(57) = True Then
                 .mudtKMF(0).mintMyCard = 0

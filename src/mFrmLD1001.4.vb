@@ -229,6 +229,9 @@ Partial Public Class mFrmLD1001
         Dim i As Integer
 
         gstrVER = "Ver " & Me.ProductVersion
+        ' Mono shows the form before it gives the first field focus, so focus is set here, before
+        ' the field handlers are attached, as Windows has it by now.
+        txt顧客コード.Focus()
 
         '初期処理
         '項目コントロールを指定
