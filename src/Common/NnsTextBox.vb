@@ -3,9 +3,9 @@ Imports System.Text
 
 Namespace NnsTextBox
 
-    'ファンクションキー番号（Fkey配列の添字）
+    'ファンクションキーの添字：F01が0から始まる（sub画面初期化のFkey(Keys.F14)が担当者13、F18が設定17）
     Public Enum Keys
-        F01 = 1
+        F01 = 0
         F02
         F03
         F04

@@ -1,7 +1,7 @@
 Imports System.Linq
 
 Public Class LookupTests
-    Private Shared Function Jan(ByVal lngIn As Long, Optional ByVal blnCheck As Boolean = True, Optional ByVal intLabel As Integer = 20) As String
+    Friend Shared Function Jan(ByVal lngIn As Long, Optional ByVal blnCheck As Boolean = True, Optional ByVal intLabel As Integer = 20) As String
         Dim objJAN As New cls共通.mClsＪＡＮ管理 With {.mblnJAN_Check = blnCheck, .mlngInJAN = lngIn, .mintKYAKU_Label_CD = intLabel}
         Return If(objJAN.Fnc顧客ラベル処理(), "OK " & objJAN.mlngOutJAN, "NG " & objJAN.mintErr_CD)
     End Function

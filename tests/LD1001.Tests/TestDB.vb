@@ -18,7 +18,11 @@ Public Module TestDB
         Return objCommDB
     End Function
 
-    Public Function Scalar(ByVal objCommDB As clsCommDB.mclsCommDB, ByVal strSQL As String) As Object
-        Return New OracleCommand(strSQL, objCommDB.mcnnMate).ExecuteScalar()
+    Public Function Scalar(ByVal objCommDB As clsCommDB.mclsCommDB, ByVal strSQL As String, ParamArray values() As Object) As Object
+        Dim cmd As New OracleCommand(strSQL, objCommDB.mcnnMate)
+        For i As Integer = 0 To values.Length - 1
+            cmd.Parameters.AddWithValue("p" & i, values(i))
+        Next
+        Return cmd.ExecuteScalar()
     End Function
 End Module
