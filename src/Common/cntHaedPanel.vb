@@ -9,7 +9,7 @@ Namespace cntHaedPanel
         Public mcntHP_NAME(9) As String
 
         Private lblName(9) As Label
-        Private ReadOnly mintX() As Integer = {10, 560, 860, 10, 100, 200, 290, 390, 460, 530}
+        Private ReadOnly mintX() As Integer = {10, 560, 860, 250, 330, 420, 500, 600, 670, 740}
         Private ReadOnly mintY() As Integer = {14, 10, 10, 62, 62, 62, 62, 62, 62, 62}
 
         Public Sub New()

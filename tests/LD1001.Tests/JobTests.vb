@@ -225,18 +225,18 @@ Public Class JobTests
 
     <Fact>
     Public Sub UnknownPostalCodeIsRegistered()
-        Scalar(gobjCommDB, "DELETE FROM ZIPMF WHERE CD = 1000002")
+        Scalar(gobjCommDB, "DELETE FROM ZIPMF WHERE CD = 1000009")
         Scalar(gobjCommDB, "DELETE FROM KMF WHERE KAISYA = 1 AND CCD = 7000015")
         F.Press(Keys.F6)
         F.Type("txt顧客コード", "7000015")
-        F.Type("txt郵便番号", "1000002")
+        F.Type("txt郵便番号", "1000009")
         Assert.Contains("郵便番号は未登録です。", F.Messages)
         F.Answer(Of MT1060.frmMT1060)(Sub(frm)
                                           frm.Controls.OfType(Of TextBox)().First().Text = "東京都千代田区"
                                           OK(frm)
                                       End Sub)
         F.Press(Keys.F3, True)
-        Assert.Equal("東京都千代田区", Scalar(gobjCommDB, "SELECT NM1 FROM ZIPMF WHERE CD = 1000002"))
+        Assert.Equal("東京都千代田区", Scalar(gobjCommDB, "SELECT NM1 FROM ZIPMF WHERE CD = 1000009"))
         Assert.Equal("東京都千代田区", Text("txt住所１"))
     End Sub
 
