@@ -107,7 +107,7 @@ Public Class FormFixture
                 Next
             End SyncLock
             If frm.GetType().Name.Contains("MessageBox") Then
-                Messages.Add(CStr(frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(frm)))
+                Messages.Add(CStr(frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)))
                 frm.DialogResult = DialogResult.Yes
             ElseIf frm.Modal Then
                 Messages.Add("unanswered " & frm.GetType().Name)
