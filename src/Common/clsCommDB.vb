@@ -115,8 +115,7 @@ Namespace clsCommDB
         'エラーログ出力
         Public Sub psbログ出力ERR(ByVal strPGMID As String, ByVal strSQL As String, ByVal objErr As Object)
             Try
-                Dim strDir As String = Xml初期設定.XmlLOG_PATH
-                If String.IsNullOrEmpty(strDir) Then strDir = mstrPATH
+                Dim strDir As String = Path.Combine(mstrPATH, If(Xml初期設定.XmlLOG_PATH, ""))
                 Directory.CreateDirectory(strDir)
                 File.AppendAllText(Path.Combine(strDir, "ERR.log"), Format(Now, "yyyy/MM/dd HH:mm:ss") & vbTab & strPGMID & vbTab & strSQL & vbTab & CStr(If(objErr, "")) & vbCrLf)
             Catch ex As Exception
