@@ -7,7 +7,7 @@ Imports System.Diagnostics
 ''' </summary>
 Public Class StartTests
     Private Shared Function Xdotool(ByVal strArgs As String) As String
-        Dim prc As Process = Process.Start(New ProcessStartInfo("xdotool", strArgs) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim prc As Process = Process.Start(New ProcessStartInfo("timeout", "60 xdotool " & strArgs) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim strOut As String = prc.StandardOutput.ReadToEnd()
         prc.WaitForExit()
         Return strOut
