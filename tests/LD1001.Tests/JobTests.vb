@@ -85,6 +85,18 @@ Public Class JobTests
         Assert.Equal("チェックディジットエラーです。", F.Form.CntFP.mcntFPstrMsg)
     End Sub
 
+    <Fact>
+    Public Sub CodeEntryRejectsACodeTheModeCannotTake()
+        NewCustomer(7000002, "既存 花子")
+        Scalar(gobjCommDB, "DELETE FROM KMF WHERE KAISYA = 1 AND CCD = 7000003")
+        F.Press(Keys.F6)
+        F.Type("txt顧客コード", "7000002")
+        F.Press(Keys.F8)
+        F.Type("txt顧客コード", "7000003")
+        Assert.Equal({"顧客コード 7000002 は既に登録されています。", "顧客コード 7000003 は登録されていません。"}, F.Messages)
+        Assert.Equal("", Text("txt顧客コード"))
+    End Sub
+
     'ラベル：20＋顧客コード10桁＋チェックディジット
     Private Shared Function Label(ByVal lngCCD As Long) As Long
         Dim str12 As String = "20" & Format(lngCCD, "0000000000")
