@@ -18,16 +18,16 @@ CREATE TABLE SEQMF (
   SEQ integer NOT NULL DEFAULT 0
 );
 
--- 顧客詳細メモ (mFrmLD1001.13.vb)
+-- 顧客詳細メモ (mFrmLD1001.13.vb): TEXT1-6 as long as the detail dialog's fields
 CREATE TABLE KMFLID (
   KAISYA  integer NOT NULL,
   CD      numeric(13) NOT NULL,
-  TEXT1   varchar(200),
-  TEXT2   varchar(200),
-  TEXT3   varchar(200),
-  TEXT4   varchar(200),
-  TEXT5   varchar(200),
-  TEXT6   varchar(200),
+  TEXT1   varchar(74),
+  TEXT2   varchar(74),
+  TEXT3   varchar(148),
+  TEXT4   varchar(666),
+  TEXT5   varchar(270),
+  TEXT6   varchar(1110),
   SETDATE integer,
   HENDATE integer,
   KOSDATE integer,

@@ -228,8 +228,6 @@ Partial Public Class mFrmLD1001
             End If
             If .mbln有効(56) = True Then
                 .mudtKMF(0).mintPointNoR = 0
-                ' Commas are not removed here, unlike the point field, so "1,000" fails to
-                ' parse and stores 0.
                 Integer.TryParse(Replace(txt預りポイント.Text.Trim, ",", ""), .mudtKMF(0).mintPointNoR)
             End If
             If .mbln有効(57) = True Then

@@ -17,13 +17,13 @@ Partial Public Class mFrmLD1001
             If e.KeyCode >= Keys.F1 And e.KeyCode <= Keys.F24 Then
                 ' Keys.F1 to Keys.F24 are consecutive, so F1 gives 1 and F12 gives 12. Keys 1, 3,
                 ' 5, 6 and 7 leave focus where it is; every other key moves focus to the panel
-                ' first.
+                ' first and is pressed only when the field's check lets focus go.
                 Select Case (e.KeyCode - Keys.F1) + 1           'ファンクションキー
                     Case 1, 3, 5, 6, 7
+                        CntFP.cntFkey_Down_Chk(e.KeyCode - Keys.F1 + 1)
                     Case Else
-                        CntFP.Focus()
+                        If CntFP.Focus() Then CntFP.cntFkey_Down_Chk(e.KeyCode - Keys.F1 + 1)
                 End Select
-                CntFP.cntFkey_Down_Chk(e.KeyCode - Keys.F1 + 1)
 
             ElseIf e.KeyCode = Keys.Home Then           'Homeキー
 

@@ -12,8 +12,9 @@ Namespace MT1060
         Public strZip_Name_2 As String = ""
 
         Private lblCD As New Label
-        Private txtNM1 As New TextBox
-        Private txtNM2 As New TextBox
+        '住所１・２の項目と同じ長さまで
+        Private txtNM1 As New TextBox With {.MaxLength = 50}
+        Private txtNM2 As New TextBox With {.MaxLength = 50}
         Private WithEvents btnOK As New Button
         Private btnCancel As New Button
 

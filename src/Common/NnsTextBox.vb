@@ -66,8 +66,6 @@ Namespace NnsTextBox
 
         '全テキストボックスの退出チェック有無
         Public Shared NnsExitCheckSh As Boolean = True
-        'メッセージ表示先（未設定時はMsgBox）
-        Public Shared NnsMsgShow As Action(Of String)
 
         Public NnsMode As USE_MODE
         Public NnsCharMode As CHAR_MODE
@@ -93,7 +91,7 @@ Namespace NnsTextBox
                 If Not fncExitCheck() Then
                     NnsErrValue = True
                     e.Cancel = True
-                    If NnsMsgShow Is Nothing Then MsgBox(NnsMsg, MsgBoxStyle.Exclamation) Else NnsMsgShow(NnsMsg)
+                    MsgBox(NnsMsg, MsgBoxStyle.Exclamation, "注意")
                 End If
             End If
             MyBase.OnValidating(e)

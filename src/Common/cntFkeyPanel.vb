@@ -29,6 +29,8 @@ Namespace cntFkeyPanel
         End Class
 
         Public Sub New()
+            'フォームのフォント拡大の上にさらに拡大しない
+            AutoScaleMode = AutoScaleMode.None
             For i As Integer = 1 To 12
                 cmdKey(i) = New cmdFkey
                 cmdKey(i).Tag = i
@@ -87,9 +89,10 @@ Namespace cntFkeyPanel
         End Sub
 
         '入力項目からフォーカスを外す（項目の退出チェックが通らなければ項目に残る）
+        'ダイアログを閉じた直後はOSのフォーカスが戻らないことがあるので、フォームのアクティブ項目で判断する
         Public Shadows Function Focus() As Boolean
             [Select]()
-            Return ContainsFocus
+            Return FindForm().ActiveControl Is Me
         End Function
 
         Private Sub cmdKey_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
@@ -100,7 +103,7 @@ Namespace cntFkeyPanel
         Private Sub cmdKey_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs)
             Dim intSlot As Integer = (mintPage - 1) * 12 + sender.Tag
             '入力項目のチェックでフォーカスが戻されたときは押下しない
-            If ContainsFocus And sender.ClientRectangle.Contains(e.Location) Then RaiseEvent cntFkey_Down(intSlot)
+            If FindForm().ActiveControl Is Me And sender.ClientRectangle.Contains(e.Location) Then RaiseEvent cntFkey_Down(intSlot)
             RaiseEvent cntFkey_Mouse(False, intSlot)
         End Sub
 

@@ -2,9 +2,23 @@ Imports System.Collections.Generic
 Imports System.Linq
 
 Public Class ControlTests
+    Implements IDisposable
 
     Private mstrShown As String
     Private mpnlFkey As cntFkeyPanel.cntFkeyPanel
+    Private WithEvents mtmrAnswer As New Timer With {.Interval = 100}
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        mtmrAnswer.Dispose()
+    End Sub
+
+    'チェックのメッセージボックスを「題名:本文」で記録して閉じる
+    Private Sub mtmrAnswer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles mtmrAnswer.Tick
+        For Each frm As Form In Application.OpenForms.Cast(Of Form).ToList()
+            Dim strMessage As String = If(frm.Visible, FormFixture.AnswerMessageBox(frm), Nothing)
+            If strMessage IsNot Nothing Then mstrShown = frm.Text & ":" & strMessage
+        Next
+    End Sub
 
     '画面と同じ設定の入力項目を、次の項目と一緒にフォームへ置く
     Private Function NewField(ByVal enmMode As NnsTextBox.NnsTextBox.USE_MODE, ByVal decMax As Decimal, ByVal intMaxByte As Integer, ByVal strFormat As String, ByVal strMsg As String) As NnsTextBox.NnsTextBox
@@ -32,8 +46,7 @@ Public Class ControlTests
         mpnlFkey = New cntFkeyPanel.cntFkeyPanel With {.Top = 80}
         frm.Controls.Add(mpnlFkey)
         frm.Show()
-        mstrShown = Nothing
-        NnsTextBox.NnsTextBox.NnsMsgShow = Sub(s) mstrShown = s
+        mtmrAnswer.Start()
         Return txt
     End Function
 
@@ -44,7 +57,7 @@ Public Class ControlTests
         mstrShown = Nothing
         txt.FindForm().SelectNextControl(txt, True, True, True, True)
         Application.DoEvents()
-        Return Not txt.Focused
+        Return txt.FindForm().ActiveControl IsNot txt
     End Function
 
     <Fact>
@@ -52,10 +65,10 @@ Public Class ControlTests
         Dim txt = NewField(NnsTextBox.NnsTextBox.USE_MODE.NUMBER, CType(99999, Decimal), 5, "#0", "入力は 0-99999 です。")
         Assert.False(Leave(txt, "100000"))
         Assert.True(txt.NnsErrValue)
-        Assert.Equal("入力は 0-99999 です。", mstrShown)
+        Assert.Equal("注意:入力は 0-99999 です。", mstrShown)
         'ファンクションキー押下前のフォーカス移動でも同じチェック
         Assert.False(mpnlFkey.Focus())
-        Assert.True(txt.Focused)
+        Assert.Same(txt, txt.FindForm().ActiveControl)
         Assert.False(Leave(txt, "-1"))
         Assert.False(Leave(txt, "1.5"))
         Assert.False(Leave(txt, "1a"))
@@ -73,7 +86,7 @@ Public Class ControlTests
         Dim txt = NewField(CType(2, NnsTextBox.NnsTextBox.USE_MODE), CType(99999999, Decimal), 10, "0000/00/00", "入力は日付です。")
         Assert.False(Leave(txt, "20240230"))
         Assert.True(txt.NnsErrValue)
-        Assert.Equal("入力は日付です。", mstrShown)
+        Assert.Equal("注意:入力は日付です。", mstrShown)
         Assert.False(Leave(txt, "2024/1/5"))
         Assert.True(Leave(txt, "20240229"))
         Assert.Equal("2024/02/29", txt.Text)

@@ -66,15 +66,15 @@ Public Class FormFixture
             End Sub)
     End Sub
 
-    ''' <summary>Types into a field (its tab page chosen first) and presses Enter there.</summary>
-    Public Sub Type(ByVal strName As String, ByVal strText As String)
+    ''' <summary>Types into a field (its tab page chosen first) and presses Enter (or another key) there.</summary>
+    Public Sub Type(ByVal strName As String, ByVal strText As String, Optional ByVal key As Keys = Keys.Return)
         Run(Sub()
                 Dim objPage As TabPage = TryCast(Field(strName).Parent, TabPage)
                 If objPage IsNot Nothing Then DirectCast(objPage.Parent, TabControl).SelectedTab = objPage
                 Field(strName).Focus()
                 Field(strName).Text = strText
             End Sub)
-        Press(Keys.Return)
+        Press(key)
     End Sub
 
     ''' <summary>The next dialog of type T that opens is handed to answer, which closes it.</summary>
@@ -106,15 +106,22 @@ Public Class FormFixture
                     End If
                 Next
             End SyncLock
-            If frm.GetType().Name.Contains("MessageBox") Then
-                Messages.Add(CStr(frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm)))
-                frm.DialogResult = DialogResult.Yes
+            Dim strMessage As String = AnswerMessageBox(frm)
+            If strMessage IsNot Nothing Then
+                Messages.Add(strMessage)
             ElseIf frm.Modal Then
                 Messages.Add("unanswered " & frm.GetType().Name)
                 frm.DialogResult = DialogResult.Cancel
             End If
         Next
     End Sub
+
+    ''' <summary>A message box is answered Yes and gives its text; any other form gives Nothing.</summary>
+    Public Shared Function AnswerMessageBox(ByVal frm As Form) As String
+        If Not frm.GetType().Name.Contains("MessageBox") Then Return Nothing
+        frm.DialogResult = DialogResult.Yes
+        Return CStr(frm.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm))
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Run(Sub() Form.Close())

@@ -185,17 +185,30 @@ Public Class JobTests
         Assert.Contains("""出力 一郎""", strCsv)
     End Sub
 
+    'each field filled to the length its designer accepts, saved and shown again on the next F10
     <Fact>
     Public Sub DetailNotesAreSaved()
         NewCustomer(7000011, "詳細 一郎")
         Scalar(gobjCommDB, "DELETE FROM KMFLID WHERE KAISYA = 1 AND CD = 7000011")
         F.Type("txt顧客コード", "7000011")
+        Dim lstSaved As New List(Of String)
+        Dim lstShown As New List(Of String)
         F.Answer(Of FrmLD1101_詳細)(Sub(frm)
                                       frm.txtTEXT1.Text = "来店時に連絡"
+                                      For Each txt In {frm.txtTEXT2, frm.txtTEXT3, frm.txtTEXT4, frm.txtTEXT5, frm.txtTEXT6}
+                                          txt.Text = New String("ｱ"c, txt.MaxLength)
+                                      Next
+                                      lstSaved.AddRange({frm.txtTEXT1.Text, frm.txtTEXT2.Text, frm.txtTEXT3.Text, frm.txtTEXT4.Text, frm.txtTEXT5.Text, frm.txtTEXT6.Text})
                                       frm.CntFP.cntFkey_Down_Chk(12)
                                   End Sub)
         F.Press(Keys.F10)
         Assert.Equal("来店時に連絡", Scalar(gobjCommDB, "SELECT TEXT1 FROM KMFLID WHERE KAISYA = 1 AND CD = 7000011"))
+        F.Answer(Of FrmLD1101_詳細)(Sub(frm)
+                                      lstShown.AddRange({frm.txtTEXT1.Text, frm.txtTEXT2.Text, frm.txtTEXT3.Text, frm.txtTEXT4.Text, frm.txtTEXT5.Text, frm.txtTEXT6.Text})
+                                      frm.CntFP.cntFkey_Down_Chk(1)
+                                  End Sub)
+        F.Press(Keys.F10)
+        Assert.Equal(lstSaved, lstShown)
     End Sub
 
     <Fact>
@@ -283,6 +296,48 @@ Public Class JobTests
         F.Press(Keys.F12)
         Assert.Equal(150, KMF("POINT", 7000016))
         Assert.Equal(30D, CDec(Scalar(gobjCommDB, "SELECT DATA7 FROM URTZ WHERE KAISYA = 1 AND CCD = 7000016")))
+        'Enter on the empty new-point box keeps the dialog open and changes nothing
+        Dim blnOpen As Boolean
+        F.Type("txt顧客コード", "7000016")
+        F.Answer(Of FrmLD1001_POINT_Chg)(Sub(frm)
+                                             OK(frm)
+                                             blnOpen = frm.Visible
+                                             frm.cmdCancel.PerformClick()
+                                         End Sub)
+        F.Press(Keys.F10, True)
+        Assert.True(blnOpen)
+        Assert.Equal("150", Text("txt最終ﾎﾟｲﾝﾄ"))
+    End Sub
+
+    'Shift+F10 converts the points typed in the dialog by MAIN 74 (100P → 10, 500P → 60, 1000P → 150; under 100 → 0)
+    <Fact>
+    Public Sub PointConversionConvertsTheTypedPoints()
+        For Each objCase In {Tuple.Create(120, "120", 10), Tuple.Create(1200, "1,200", 150), Tuple.Create(50, "50", 0)}
+            NewCustomer(7000021, "換算 一郎", objCase.Item1)
+            Scalar(gobjCommDB, "DELETE FROM URTZ WHERE KAISYA = 1 AND CCD = 7000021")
+            F.Type("txt顧客コード", "7000021")
+            F.Answer(Of FrmLD1001_POINT_Chg)(Sub(frm)
+                                                 frm.txt変更前ポイント.Text = objCase.Item2
+                                                 frm.cmd換算.PerformClick()
+                                                 OK(frm)
+                                             End Sub)
+            F.Press(Keys.F10, True)
+            F.Press(Keys.F12)
+            Assert.Equal(objCase.Item3, KMF("POINT", 7000021))
+            Assert.Equal(CDec(objCase.Item3 - objCase.Item1), CDec(Scalar(gobjCommDB, "SELECT DATA7 FROM URTZ WHERE KAISYA = 1 AND CCD = 7000021")))
+        Next
+    End Sub
+
+    'F12 while a field refuses its value: the field's check is shown and nothing is saved
+    <Fact>
+    Public Sub KeyIsNotPressedPastARefusedField()
+        NewCustomer(7000022, "拒否 一郎", 120)
+        Scalar(gobjCommDB, "DELETE FROM URTZ WHERE KAISYA = 1 AND CCD = 7000022")
+        F.Type("txt顧客コード", "7000022")
+        F.Type("txt最終ﾎﾟｲﾝﾄ", "-5", Keys.F12)
+        Assert.Equal({"入力は 0-999999999 です。"}, F.Messages)
+        Assert.Equal(120, KMF("POINT", 7000022))
+        Assert.Null(Scalar(gobjCommDB, "SELECT DATA7 FROM URTZ WHERE KAISYA = 1 AND CCD = 7000022"))
     End Sub
 
     <Fact>
