@@ -182,7 +182,7 @@ Partial Public Class mFrmLD1001
                         Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
                         '郵便番号
                     Case "txt郵便番号"
-                        txt郵便番号.Text = Format(objMaster.mlngOutCD, "000-000")
+                        txt郵便番号.Text = Format(objMaster.mlngOutCD, "000-0000")
                         ' The address lines are filled from the postal lookup only when blank, so
                         ' typed addresses are kept.
                         If txt住所１.Text.Trim = vbNullString Then

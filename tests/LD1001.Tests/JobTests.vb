@@ -368,6 +368,13 @@ Public Class JobTests
         F.Press(Keys.Home)
         Assert.Equal("2", Text("txt加入店"))
         Assert.Equal("駅前店", Text("lbl加入店名"))
+        F.Answer(Of frmMASTER_GET.mfrmMASTER_GET)(Sub(frm) Choose(frm, "1500001"))
+        F.Run(Sub() F.Field("txt郵便番号").Focus())
+        F.Press(Keys.Home)
+        Assert.Equal("150-0001", Text("txt郵便番号"))
+        F.Press(Keys.F12)
+        Assert.Equal("150-0001", KMF("ZIPCD", 7000018))
+        Assert.Equal("東京都渋谷区", KMF("ADDR1", 7000018))
     End Sub
 
     <Fact>
