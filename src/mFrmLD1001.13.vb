@@ -247,15 +247,15 @@ Partial Public Class mFrmLD1001
             .txtTEXT5.Text = ""
             .txtTEXT6.Text = ""
 
-            ' FndKMFLID_GET always returns True, so the dialog opens whether or not a row
-            ' exists.
+            ' FndKMFLID_GET returns True whether or not a row exists, and False only when the
+            ' read fails, so the dialog does not open blank over notes it could not read.
             If FndKMFLID_GET(lngKYAKU) = True Then
                 '表示
                 .ShowDialog()
                 If .mblnWrite = True Then
-                    ' Saving replaces the row by delete then insert. Each step commits on its
-                    ' own, and the insert runs whenever the delete executed, even if the
-                    ' delete matched no row.
+                    ' Saving replaces the row by delete then insert in one transaction: the
+                    ' delete is committed only with the insert, which runs whenever the delete
+                    ' executed, even if the delete matched no row.
                     If FncKMFLID_Delete(lngKYAKU) Then
                         Call FncKMFLID_Insert(lngKYAKU)
                     End If
@@ -298,7 +298,8 @@ Partial Public Class mFrmLD1001
             End With
         End If
         ' The reader is closed after every read so the connection is free for the delete and
-        ' insert that may follow.
+        ' insert that may follow. A failed read has no reader.
+        If drdMate Is Nothing Then Return False
         drdMate.Close()
     End Function
 
@@ -311,7 +312,7 @@ Partial Public Class mFrmLD1001
         strSQL = strSQL & "       KAISYA = " & gintIni会社
         strSQL = strSQL & "   AND CD     = " & lngKYAKU
 
-        If FncSQL_write_Exec(strSQL) Then
+        If FncSQL_write_Exec(strSQL, False) Then
         Else
             FncKMFLID_Delete = False
         End If
@@ -380,17 +381,18 @@ Partial Public Class mFrmLD1001
                 Return False
             End If
         Catch oExcept As Exception
+            drdMate = Nothing
             Call gobjCommDB.psbログ出力ERR(gstrPGMID, strSQL, Nothing)
             Return False
         End Try
     End Function
 #End Region
     'SQL実行 Write
-    Public Function FncSQL_write_Exec(ByVal strSQL As String) As Boolean
+    Public Function FncSQL_write_Exec(ByVal strSQL As String, Optional ByVal blnCommit As Boolean = True) As Boolean
         Dim wintRecordSu As Integer
-        ' Every write opens and commits its own transaction, so several calls to this function
-        ' cannot be grouped into one unit.
-        mtrnOracle = mcnnMate.BeginTransaction
+        ' A write with blnCommit False leaves its transaction open, and the next write runs in
+        ' it and commits or rolls back both.
+        If mtrnOracle Is Nothing Then mtrnOracle = mcnnMate.BeginTransaction
         Try
             With mcmdMate
                 .CommandType = CommandType.Text
@@ -402,12 +404,16 @@ Partial Public Class mFrmLD1001
             ' this statement.
             mcmdMate.Transaction = mtrnOracle
             wintRecordSu = mcmdMate.ExecuteNonQuery
-            mtrnOracle.Commit()
+            If blnCommit Then
+                mtrnOracle.Commit()
+                mtrnOracle = Nothing
+            End If
             Return True
         Catch oExcept As Exception
             ' On failure the statement is rolled back and its SQL text is logged, and the
             ' caller only sees False.
             mtrnOracle.Rollback()
+            mtrnOracle = Nothing
             Call gobjCommDB.psbログ出力ERR(gstrPGMID, strSQL, Nothing)
             Return False
         End Try

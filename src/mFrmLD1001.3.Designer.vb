@@ -496,7 +496,7 @@ Partial Public Class mFrmLD1001
         Me.txt自由２.NnsMaxByte = 4
         Me.txt自由２.NnsMaxValue = CType(9999, Decimal)
         Me.txt自由２.NnsMinValue = CType(0, Decimal)
-        Me.txt自由２.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.KANJI
+        Me.txt自由２.NnsMode = NnsTextBox.NnsTextBox.USE_MODE.NUMBER
         Me.txt自由２.NnsMsg = "入力は 0-9999 です。"
         Me.txt自由２.NnsNextFocus = False
         Me.txt自由２.NnsOnlyChar = ""

@@ -614,10 +614,10 @@ Partial Class mFrmLD1001
         Me.txt紹介者.Name = "txt紹介者"
         Me.txt紹介者.NnsCharMode = Global.NnsTextBox.NnsTextBox.CHAR_MODE.半角英数
         Me.txt紹介者.NnsDecimal = 0
-        Me.txt紹介者.NnsDefault = "#0"
+        Me.txt紹介者.NnsDefault = ""
         Me.txt紹介者.NnsErrValue = false
         Me.txt紹介者.NnsExitCheck = true
-        Me.txt紹介者.NnsFormat = ""
+        Me.txt紹介者.NnsFormat = "#0"
         Me.txt紹介者.NnsMaxByte = 14
         Me.txt紹介者.NnsMaxValue = New Decimal(New Integer() {276447231, 23283, 0, 0})
         Me.txt紹介者.NnsMinValue = New Decimal(New Integer() {0, 0, 0, 0})

@@ -475,14 +475,15 @@ Partial Public Class mFrmLD1001
                     wkCD = 0
                     Long.TryParse(txt顧客コード.Text, wkCD)
                     ' fnc移行削除処理 reads the customer code from this text box, so the migration code
-                    ' is placed there first and the typed code is restored before registering. If
-                    ' the migration delete fails, blnRet stays False and the failure message is
-                    ' shown.
+                    ' is placed there first and the typed code is restored after it. If the
+                    ' migration delete fails, blnRet stays False and the failure message is shown.
                     txt顧客コード.Text = Format(glngIkouKyaku, "0")
                     '旧顧客データを先に削除
                     If fnc移行削除処理() = True Then
                         txt顧客コード.Text = Format(wkCD, "0")
                         blnRet = fnc新規登録処理()
+                    Else
+                        txt顧客コード.Text = Format(wkCD, "0")
                     End If
                 Else
                     blnRet = fnc新規登録処理()

@@ -54,9 +54,6 @@ Partial Public Class mFrmLD1001
     ''' </summary>
     Private Sub txt紹介者_LostFocus(sender As System.Object, e As System.EventArgs) Handles txt紹介者.LostFocus
         Dim strName As String
-        ' Unlike the other lookups, the cancel flag is cleared first, so this check also runs when
-        ' focus arrives here from a skipped field.
-        mblnChk_Cancel = False
         mblnERR_On = False
         If (mblnChk_Cancel = False And txt紹介者.NnsErrValue = False) Then
             Dim lngCode As Long = 0

@@ -69,14 +69,14 @@ Partial Class mFrmLD1001
                         ' as Top, so the label sits beside the box on one row.
                         lbl顧客コード.Left = mudt項目Data(intCnt).mintPos1
                         txt顧客コード.Left = mudt項目Data(intCnt).mintPos2
-                        lbl顧客コード.TabIndex = mudt項目Data(intCnt).mintIndex
+                        txt顧客コード.TabIndex = mudt項目Data(intCnt).mintIndex
                         ' CBool turns a stored 0 into False and any other number into True. So
                         ' only a 0 in the setup makes Tab skip this box.
                         txt顧客コード.TabStop = CBool(mudt項目Data(intCnt).mintTabStop)
                         gobjKmf.mbln有効(3) = True 'KMF顧客コード
                         mbln有効(intCnt) = True
                         If mudt項目Data(intCnt).mintIndex > mintLastFieldOfMain Then
-                            mintLastFieldOfMain = intCnt
+                            mintLastFieldOfMain = mudt項目Data(intCnt).mintIndex
                         End If
                     End If
 
@@ -173,6 +173,7 @@ Partial Class mFrmLD1001
                 ' Item 6 raises KMF slot 2 and counts toward the Main marker.
                 Case 6 '---- 履歴コード
                     lbl履歴コード.Visible = False
+                    lbl履歴名前.Visible = False
                     ' mblnChk_Cancel is set before the level test, so it becomes True whenever
                     ' this case runs, even when the item stays hidden. Items 7, 8 and 62 to 69 do
                     ' the same, and nothing in this method sets it back to False.
@@ -495,6 +496,7 @@ Partial Class mFrmLD1001
                 Case 18 '---- 親番号
                     lbl親番号.Visible = False
                     txt親番号.Visible = False
+                    lbl親番号名.Visible = False
                     gobjKmf.mbln有効(15) = False
                     mbln有効(intCnt) = False
                     If mudt項目Data(intCnt).mintLevel <= 0 Then
@@ -1230,7 +1232,7 @@ Partial Class mFrmLD1001
                         lbl締日.Left = mudt項目Data(intCnt).mintPos1
                         lblタイトル１.Left = mudt項目Data(intCnt).mintPos2
                         txt締日１.Left = mudt項目Data(intCnt).mintPos2
-                        lbl締日.Text = mudt項目Data(intCnt).mstrName
+                        lbl締日.Text = mudt項目Data(intCnt).mstrName.Trim()
                         txt締日１.TabIndex = mudt項目Data(intCnt).mintIndex
                         txt締日１.TabStop = CBool(mudt項目Data(intCnt).mintTabStop)
                         gobjKmf.mbln有効(39) = True
@@ -1460,8 +1462,8 @@ Partial Class mFrmLD1001
                     ElseIf (mudt項目Data(intCnt).mintLevel >= gintIni端末Level) Or (mudt項目Data(intCnt).mintLevel >= gintIni担当Level) Then
                         lbl最終ポイント更新日.Visible = True
                         txt最終ﾎﾟｲﾝﾄ更新日.Visible = True
-                        txt最終ﾎﾟｲﾝﾄ更新日.Visible = True
                         lbl最終ポイント更新日.Text = mudt項目Data(intCnt).mstrName.Trim()
+                        lbl最終ポイント更新日.Top = mudt項目Data(intCnt).mintLine
                         txt最終ﾎﾟｲﾝﾄ更新日.Top = mudt項目Data(intCnt).mintLine
                         lbl最終ポイント更新日.Left = mudt項目Data(intCnt).mintPos1
                         txt最終ﾎﾟｲﾝﾄ更新日.Left = mudt項目Data(intCnt).mintPos2
@@ -1601,12 +1603,14 @@ Partial Class mFrmLD1001
 
                 ' Item 60 raises KMF slot 56 and counts toward the Etc marker.
                 Case 60 '---- 預りポイント
+                    lbl預りポイント.Visible = False
                     txt預りポイント.Visible = False
                     gobjKmf.mbln有効(56) = False
                     mbln有効(intCnt) = False
                     If mudt項目Data(intCnt).mintLevel <= 0 Then
                         '--- It is error case!!
                     ElseIf (mudt項目Data(intCnt).mintLevel >= gintIni端末Level) Or (mudt項目Data(intCnt).mintLevel >= gintIni担当Level) Then
+                        lbl預りポイント.Visible = True
                         txt預りポイント.Visible = True
                         lbl預りポイント.Text = mudt項目Data(intCnt).mstrName.Trim()
                         lbl預りポイント.Top = mudt項目Data(intCnt).mintLine
@@ -1626,6 +1630,7 @@ Partial Class mFrmLD1001
                 ' Pos3 on the same row.
                 Case 61 '---- ご利用カード
 
+                    lblご利用カード.Visible = False
                     lblカード名.Visible = False
                     txtご利用カード.Visible = False
                     gobjKmf.mbln有効(57) = False

@@ -209,6 +209,13 @@ Public Class JobTests
                                   End Sub)
         F.Press(Keys.F10)
         Assert.Equal(lstSaved, lstShown)
+        'a save whose insert fails (a text longer than its column) keeps the notes stored before
+        F.Answer(Of FrmLD1101_詳細)(Sub(frm)
+                                      frm.txtTEXT1.Text = New String("ｲ"c, frm.txtTEXT1.MaxLength + 1)
+                                      frm.CntFP.cntFkey_Down_Chk(12)
+                                  End Sub)
+        F.Press(Keys.F10)
+        Assert.Equal("来店時に連絡", Scalar(gobjCommDB, "SELECT TEXT1 FROM KMFLID WHERE KAISYA = 1 AND CD = 7000011"))
     End Sub
 
     <Fact>
@@ -334,8 +341,10 @@ Public Class JobTests
         NewCustomer(7000022, "拒否 一郎", 120)
         Scalar(gobjCommDB, "DELETE FROM URTZ WHERE KAISYA = 1 AND CCD = 7000022")
         F.Type("txt顧客コード", "7000022")
+        F.Type("txt自由２", "ab", Keys.F12)
+        F.Type("txt自由２", "")
         F.Type("txt最終ﾎﾟｲﾝﾄ", "-5", Keys.F12)
-        Assert.Equal({"入力は 0-999999999 です。"}, F.Messages)
+        Assert.Equal({"入力は 0-9999 です。", "入力は 0-999999999 です。"}, F.Messages)
         Assert.Equal(120, KMF("POINT", 7000022))
         Assert.Null(Scalar(gobjCommDB, "SELECT DATA7 FROM URTZ WHERE KAISYA = 1 AND CCD = 7000022"))
     End Sub
@@ -375,6 +384,32 @@ Public Class JobTests
         F.Press(Keys.F12)
         Assert.Equal("150-0001", KMF("ZIPCD", 7000018))
         Assert.Equal("東京都渋谷区", KMF("ADDR1", 7000018))
+    End Sub
+
+    'the layout run again under a level above the items' hides each item with its label
+    <Fact>
+    Public Sub ScreenLayoutFollowsTheLevels()
+        NewCustomer(7000024, "段階 一郎")
+        F.Type("txt顧客コード", "7000024")
+        F.Type("txt預りポイント", "0")
+        Dim subSet As MethodInfo = GetType(mFrmLD1001).GetMethod("sub画面項目セット処理", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Dim intLevel() As Integer = {gintIni端末Level, gintIni担当Level}
+        Dim lstShown As New List(Of Boolean)
+        Try
+            gintIni端末Level = 2
+            gintIni担当Level = 2
+            F.Run(Sub()
+                      subSet.Invoke(F.Form, Nothing)
+                      For Each strName In {"lbl預りポイント", "lblご利用カード"}
+                          lstShown.Add(F.Field(strName).Visible)
+                      Next
+                  End Sub)
+        Finally
+            gintIni端末Level = intLevel(0)
+            gintIni担当Level = intLevel(1)
+            F.Run(Sub() subSet.Invoke(F.Form, Nothing))
+        End Try
+        Assert.Equal({False, False}, lstShown)
     End Sub
 
     <Fact>
