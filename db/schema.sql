@@ -18,7 +18,7 @@ CREATE TABLE SEQMF (
   SEQ integer NOT NULL DEFAULT 0
 );
 
--- 顧客詳細メモ (mFrmLD1001.13.vb): TEXT1-6 as long as the detail dialog's fields
+-- 顧客詳細メモ (mFrmLD1001.ポイント履歴_詳細.vb): TEXT1-6 as long as the detail dialog's fields
 CREATE TABLE KMFLID (
   KAISYA  integer NOT NULL,
   CD      numeric(13) NOT NULL,
