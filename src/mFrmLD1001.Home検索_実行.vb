@@ -648,11 +648,11 @@ Partial Public Class mFrmLD1001
 
 
     End Sub
-    Private Sub NnsTextBox14_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRADDR2.TextChanged
+    Private Sub txtRADDR2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRADDR2.TextChanged
 
     End Sub
 
-    Private Sub NnsTextBox14_TextChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRYOSYU.TextChanged
+    Private Sub txtRYOSYU_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRYOSYU.TextChanged
 
     End Sub
 

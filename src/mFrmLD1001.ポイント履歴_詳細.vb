@@ -7,7 +7,6 @@ Imports cntFkeyPanel
 Imports NnsTextBox
 
 Imports LD1001.FrmLD1101_詳細
-Imports clsKMF
 
 Imports clsKmfLD
 Imports clsSKMF

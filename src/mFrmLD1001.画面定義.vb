@@ -3,7 +3,6 @@ Option Explicit On
 
 Imports LD1001.ModLD1001_Main
 Imports cntFkeyPanel
-Imports cntFkeyPanel86
 Imports System.IO
 Imports System.Xml.Serialization
 Imports System.Text

@@ -7,7 +7,6 @@ Imports System.Windows.Forms
 Imports cntHaedPanel
 Imports cntFkeyPanel
 Imports System.Data.OracleClient
-Imports WelvolorTextBox
 Imports clsCommDB
 
 Partial Public Class mFrmLD1001
