@@ -85,37 +85,37 @@ Partial Public Class mFrmLD1001
                     objMaster.mlngInCond1_From = 0
                     objMaster.mlngInCond1_To = 99999
                 Case "txt地区"
-                    objMaster.mintInMasterSub = 90
+                    objMaster.mintInMasterSub = C_Main_地区
                     objMaster.mstrInCond1_Name = "地区:"
                     objMaster.mlngInCond1_From = 0
                     objMaster.mlngInCond1_To = 99999
                 Case "txt自由１"
-                    objMaster.mintInMasterSub = 91
+                    objMaster.mintInMasterSub = C_Main_自由1
                     objMaster.mstrInCond1_Name = gstrFreeCode(0) & ":"
                     objMaster.mlngInCond1_From = 0
                     objMaster.mlngInCond1_To = 9999
                 Case "txt自由２"
-                    objMaster.mintInMasterSub = 92
+                    objMaster.mintInMasterSub = C_Main_自由2
                     objMaster.mstrInCond1_Name = gstrFreeCode(1) & ":"
                     objMaster.mlngInCond1_From = 0
                     objMaster.mlngInCond1_To = 9999
                 Case "txt自由３"
-                    objMaster.mintInMasterSub = 93
+                    objMaster.mintInMasterSub = C_Main_自由3
                     objMaster.mstrInCond1_Name = gstrFreeCode(2) & ":"
                     objMaster.mlngInCond1_From = 0
                     objMaster.mlngInCond1_To = 9999
                 Case "txt自由４"
-                    objMaster.mintInMasterSub = 94
+                    objMaster.mintInMasterSub = C_Main_自由4
                     objMaster.mstrInCond1_Name = gstrFreeCode(3) & ":"
                     objMaster.mlngInCond1_From = 0
                     objMaster.mlngInCond1_To = 9999
                 Case "txt自由５"
-                    objMaster.mintInMasterSub = 95
+                    objMaster.mintInMasterSub = C_Main_自由5
                     objMaster.mstrInCond1_Name = gstrFreeCode(4) & ":"
                     objMaster.mlngInCond1_From = 0
                     objMaster.mlngInCond1_To = 9999
                 Case "txt自由６"
-                    objMaster.mintInMasterSub = 96
+                    objMaster.mintInMasterSub = C_Main_自由6
                     objMaster.mstrInCond1_Name = gstrFreeCode(5) & ":"
                     objMaster.mlngInCond1_From = 0
                     objMaster.mlngInCond1_To = 9999
@@ -124,7 +124,7 @@ Partial Public Class mFrmLD1001
                     objMaster.mlngInCond1_From = 0
                     objMaster.mlngInCond1_To = 9999
                 Case "txtご利用カード"
-                    objMaster.mintInMasterSub = 1
+                    objMaster.mintInMasterSub = C_Main_カード
                     objMaster.mstrInCond1_Name = "カード会社コード:"
                     objMaster.mlngInCond1_From = 0
                     objMaster.mlngInCond1_To = 999
@@ -407,16 +407,16 @@ Partial Public Class mFrmLD1001
 
         If gblnIni実行chk = True Then
             Select Case mint処理区分
-                Case 1
+                Case 新規
                     Call gobjCommDB.FncGET_MSG(11, 0)
                     strMsg_1 = gobjCommDB.mstrMsg_1
-                Case 2
+                Case 変更
                     Call gobjCommDB.FncGET_MSG(12, 0)
                     strMsg_1 = gobjCommDB.mstrMsg_1
-                Case 3
+                Case 削除
                     Call gobjCommDB.FncGET_MSG(13, 0)
                     strMsg_1 = gobjCommDB.mstrMsg_1
-                Case 7
+                Case 消去
                     strMsg_1 = "消去を実行しても良いですか"
             End Select
             wkKey = MessageBox.Show(strMsg_1, "確認", MessageBoxButtons.YesNo)
@@ -429,7 +429,7 @@ Partial Public Class mFrmLD1001
 
         ' Erase always asks a second time, even when gblnIni実行chk is off. No is the default
         ' button, so pressing Enter cancels.
-        If mint処理区分 = 7 Then
+        If mint処理区分 = 消去 Then
             strMsg_1 = "実行を行うとこの顧客は完全に消去され復元できません。" & vbCrLf
             strMsg_1 = strMsg_1 & "実行してもいいですか" & vbCrLf
             wkKey = MessageBox.Show(strMsg_1, "確認", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
@@ -463,7 +463,7 @@ Partial Public Class mFrmLD1001
 
 
             ' mint処理区分: 1 registers, 2 changes, 3 deletes, 7 erases.
-            If mint処理区分 = 1 Then
+            If mint処理区分 = 新規 Then
                 If blnu = True Then
                     Call gobjCommDB.FncGET_MSG(122, 85)
                     strMsg = gobjCommDB.mstrMsg_1 & Format(.mudtKMF(0).mlngCCD, "#0") & gobjCommDB.mstrMsg_2
@@ -498,11 +498,11 @@ Partial Public Class mFrmLD1001
                 Else
                     'データのある場合。処理区分により分岐処理
                     Select Case mint処理区分
-                        Case 7
+                        Case 消去
                             blnRet = Fnc消去処理()
-                        Case 2
+                        Case 変更
                             blnRet = fnc変更処理()
-                        Case 3
+                        Case 削除
                             blnRet = fnc削除処理()
                     End Select
                 End If
@@ -511,16 +511,16 @@ Partial Public Class mFrmLD1001
             '処理結果メッセージ
             If blnRet Then
                 Select Case mint処理区分
-                    Case 1
+                    Case 新規
                         Call gobjCommDB.FncGET_MSG(122, 81)
                         CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1 & " : " & Format(.mudtKMF(0).mlngCCD, "#0") & gobjCommDB.mstrMsg_2
-                    Case 2
+                    Case 変更
                         Call gobjCommDB.FncGET_MSG(122, 82)
                         CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1 & " : " & Format(.mudtKMF(0).mlngCCD, "#0") & gobjCommDB.mstrMsg_2
-                    Case 3
+                    Case 削除
                         Call gobjCommDB.FncGET_MSG(122, 83)
                         CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1 & " : " & Format(.mudtKMF(0).mlngCCD, "#0") & gobjCommDB.mstrMsg_2
-                    Case 7
+                    Case 消去
                         Call gobjCommDB.FncGET_MSG(122, 83)
                         ' Erase reuses the delete message (122, 83) but replaces its trailing text
                         ' with its own wording.
@@ -539,7 +539,7 @@ Partial Public Class mFrmLD1001
     Private Sub Tab顧客_Selected(ByVal sender As Object, ByVal e As System.Windows.Forms.TabControlEventArgs) Handles Tab顧客.Selected
         Dim i As Integer
         Select Case Tab顧客.SelectedIndex
-            Case 0
+            Case C_メインTab
                 ' 6, 27, 40 and 53 are the first item indexes searched on tabs 0 to 3.
                 For i = 6 To mintMax_項目
                     If mbln有効(i) And cntTextBox(i) IsNot Nothing Then
@@ -547,7 +547,7 @@ Partial Public Class mFrmLD1001
                         Exit For
                     End If
                 Next
-            Case 1
+            Case C_属性Tab
                 '売掛タブに有効な表示項目がない場合
 
                 If mintLastFieldOfAttr = 0 Then
@@ -555,7 +555,7 @@ Partial Public Class mFrmLD1001
                     gobjCommDB.FncGET_MSG(92, 0)
                     MsgBox(gobjCommDB.mstrMsg_1, MsgBoxStyle.OkOnly, "警告")
                     mblnChk_Cancel = True
-                    Tab顧客.SelectedIndex = 0
+                    Tab顧客.SelectedIndex = C_メインTab
                     Exit Sub
 
                 End If
@@ -565,14 +565,14 @@ Partial Public Class mFrmLD1001
                         Exit For
                     End If
                 Next
-            Case 2
+            Case C_売掛Tab
                 'カードタブに有効な表示項目がない場合
                 If mintLastFieldOfKake = 0 Then
                     mblnChk_Cancel = True
                     gobjCommDB.FncGET_MSG(92, 0)
                     MsgBox(gobjCommDB.mstrMsg_1, MsgBoxStyle.OkOnly, "警告")
                     mblnChk_Cancel = True
-                    Tab顧客.SelectedIndex = 0
+                    Tab顧客.SelectedIndex = C_メインTab
                     Exit Sub
                 End If
                 For i = 40 To mintMax_項目
@@ -581,14 +581,14 @@ Partial Public Class mFrmLD1001
                         Exit For
                     End If
                 Next
-            Case 3
+            Case C_その他Tab
                 'その他タブに有効な表示項目がない場合
                 If mintLastFieldOfEtc = 0 Then
                     mblnChk_Cancel = True
                     gobjCommDB.FncGET_MSG(92, 0)
                     MsgBox(gobjCommDB.mstrMsg_1, MsgBoxStyle.OkOnly, "警告")
                     mblnChk_Cancel = True
-                    Tab顧客.SelectedIndex = 0
+                    Tab顧客.SelectedIndex = C_メインTab
                     Exit Sub
                 End If
                 For i = 53 To mintMax_項目
@@ -660,7 +660,7 @@ Partial Public Class mFrmLD1001
         Select Case intI
             ' For function keys 1, 3, 5, 6 and 7, pressing the mouse sets the cancel flag and
             ' turns the exit check off. Releasing it reverses both.
-            Case 1, 3, 5, 6, 7
+            Case F終了, F中止, Fフリー, F新規, F変更
                 mblnChk_Cancel = e
                 NnsTextBox.NnsTextBox.NnsExitCheckSh = Not e
         End Select

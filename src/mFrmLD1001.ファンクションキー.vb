@@ -19,7 +19,7 @@ Partial Public Class mFrmLD1001
                 ' 5, 6 and 7 leave focus where it is; every other key moves focus to the panel
                 ' first and is pressed only when the field's check lets focus go.
                 Select Case (e.KeyCode - Keys.F1) + 1           'ファンクションキー
-                    Case 1, 3, 5, 6, 7
+                    Case F終了, F中止, Fフリー, F新規, F変更
                         CntFP.cntFkey_Down_Chk(e.KeyCode - Keys.F1 + 1)
                     Case Else
                         If CntFP.Focus() Then CntFP.cntFkey_Down_Chk(e.KeyCode - Keys.F1 + 1)
@@ -49,13 +49,13 @@ Partial Public Class mFrmLD1001
             ElseIf e.KeyCode = Keys.Return Or e.KeyCode = Keys.Tab Then  'Enterキー
                 If Me.ActiveControl.Name = "chk買上履歴集計" Or Me.ActiveControl.Name = "chkDM送付" Or Me.ActiveControl.Name = "chkメール送付" Then
                     If Me.ActiveControl.TabIndex = mintLastFieldOfMain Then
-                        Tab顧客.SelectedIndex = 1
+                        Tab顧客.SelectedIndex = C_属性Tab
                     Else
                         Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
                     End If
                 ElseIf Me.ActiveControl.Name = "chk売掛" Then
                     If Me.ActiveControl.TabIndex = mintLastFieldOfKake Then
-                        Tab顧客.SelectedIndex = 3
+                        Tab顧客.SelectedIndex = C_その他Tab
                     Else
                         Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
                     End If
@@ -63,13 +63,13 @@ Partial Public Class mFrmLD1001
                     ' Enter on the last field of a tab goes to the next tab in the order main (0),
                     ' attributes (1), credit (2), other (3), then back to main.
                     If Me.ActiveControl.TabIndex = mintLastFieldOfMain Then
-                        Tab顧客.SelectedIndex = 1
+                        Tab顧客.SelectedIndex = C_属性Tab
                     ElseIf Me.ActiveControl.TabIndex = mintLastFieldOfAttr Then
-                        Tab顧客.SelectedIndex = 2
+                        Tab顧客.SelectedIndex = C_売掛Tab
                     ElseIf Me.ActiveControl.TabIndex = mintLastFieldOfKake Then
-                        Tab顧客.SelectedIndex = 3
+                        Tab顧客.SelectedIndex = C_その他Tab
                     ElseIf Me.ActiveControl.TabIndex = mintLastFieldOfEtc Then
-                        Tab顧客.SelectedIndex = 0
+                        Tab顧客.SelectedIndex = C_メインTab
                     Else
                         If Me.ActiveControl.Name = "txt顧客コード" Then
                             mblnChk_Cancel = False
@@ -132,9 +132,9 @@ Partial Public Class mFrmLD1001
         Dim wlngTanto As Long
 
         Select Case e
-            Case 1
+            Case F終了
                 Me.Close()
-            Case 3           'クリア
+            Case F中止           'クリア
                 NnsTextBox.NnsTextBox.NnsExitCheckSh = False
                 System.Windows.Forms.Application.DoEvents()
                 NnsTextBox.NnsTextBox.NnsExitCheckSh = True
@@ -146,34 +146,34 @@ Partial Public Class mFrmLD1001
                 txt顧客コード.Focus()
 
             ' The check is cancelled before the Home action runs on item 0.
-            Case 13
+            Case F担当
                 mblnChk_Cancel = True
 
                 subHome_Key_Down(0)
 
-            Case 5           '処理区分　検索
+            Case Fフリー           '処理区分　検索
 
-                mint処理区分 = 0
-
-                sub処理区分画面設定()
-
-            Case 6           '処理区分　新規
-
-                mint処理区分 = 1
-
-                sub処理区分画面設定()
-            Case 7           '処理区分　変更
-
-                mint処理区分 = 2
+                mint処理区分 = フリー
 
                 sub処理区分画面設定()
 
-            Case 8           '処理区分　削除
+            Case F新規           '処理区分　新規
 
-                mint処理区分 = 3
+                mint処理区分 = 新規
 
                 sub処理区分画面設定()
-            Case 9
+            Case F変更           '処理区分　変更
+
+                mint処理区分 = 変更
+
+                sub処理区分画面設定()
+
+            Case F削除           '処理区分　削除
+
+                mint処理区分 = 削除
+
+                sub処理区分画面設定()
+            Case F出力
                 'ﾏｽﾀ参照
                 wFrmKMF_Out = New FrmKMF_Out.mFrmKMF_Out
 
@@ -199,7 +199,7 @@ Partial Public Class mFrmLD1001
                     ' When the customer code is disabled, focus goes to the control after it.
                     Me.SelectNextControl((txt顧客コード), True, True, True, True)
                 End If
-            Case 11
+            Case F検索
                 '移行顧客
                 gblnIkouKyaku = False
                 glngIkouKyaku = 0
@@ -209,7 +209,7 @@ Partial Public Class mFrmLD1001
                     If .blnOutFlag = True Then
                         ' In new mode the chosen customer is loaded as a migration source. In any
                         ' other mode its code is typed into the code field and looked up as usual.
-                        If mint処理区分 = 1 Then            '処理区分が新規の場合
+                        If mint処理区分 = 新規 Then            '処理区分が新規の場合
                             gblnIkouKyaku = True
                             glngIkouKyaku = .lngKYAKU
                             '************************
@@ -282,7 +282,7 @@ Partial Public Class mFrmLD1001
                     End If
                 End With
 
-            Case 17
+            Case F設定
 
                 wFrm設定 = New FrmLD1001_設定
                 wFrm設定.ShowDialog()
@@ -293,18 +293,18 @@ Partial Public Class mFrmLD1001
                 CntFP.cntsubFP_Disp(1)
 
 
-            Case 2
+            Case F採番
                 Sub顧客自動採番()
                 txt顧客コード.Focus()
-            Case 15
+            Case F郵便
                 Sub郵便番号新規()
                 '2007/05/24 新規台帳登録をスキップ
-                Fkey(15) = False
+                Fkey(F郵便) = False
                 subFkey_Function()
 
                 CntFP.cntsubFP_Disp(1)
 
-            Case 23
+            Case F店舗ＤＭ
                 wlngKYAKU = 0
                 wintKAIIN_TENCD = 0
                 wlngTanto = 0
@@ -338,7 +338,7 @@ Partial Public Class mFrmLD1001
                 CntFP.cntsubFP_Disp(1)
 
 
-            Case 22
+            Case Fﾎﾟｲﾝﾄ換算
                 Select Case gintPoint_ChgType
                     Case 1, 2
                         wFrmLD1001_POINT_Chg = New FrmLD1001_POINT_Chg
@@ -374,11 +374,11 @@ Partial Public Class mFrmLD1001
                 End Select
 
                 CntFP.cntsubFP_Disp(1)
-            Case 20
-                mint処理区分 = 7
+            Case F消去
+                mint処理区分 = 消去
 
                 sub処理区分画面設定()
-            Case 10
+            Case F詳細
                 Sub詳細表示処理(txt顧客コード.Text)
         End Select
 
@@ -411,27 +411,27 @@ Partial Public Class mFrmLD1001
     ''' </summary>
     Private Sub sub処理区分画面設定()
 
-        Fkey(2) = False
+        Fkey(F採番) = False
         subFkey_Function()
 
-        Fkey(20) = False
+        Fkey(F消去) = False
         subFkey_Function()
 
-        Fkey(22) = False
+        Fkey(Fﾎﾟｲﾝﾄ換算) = False
         subFkey_Function()
 
         Select Case mint処理区分
-            Case 0                                            '----------検索モード
+            Case フリー                                            '----------検索モード
                 fncChangeBackColor(gcolBフリー)                             'BackColor変更
 
                 lbl処理区分.ForeColor = gcolFフリー
                 lbl処理区分.Text = ""
 
-                CntFP.mcntFPstrB_NAME(11) = "顧客検索"
-                Fkey(11) = True
+                CntFP.mcntFPstrB_NAME(F検索) = "顧客検索"
+                Fkey(F検索) = True
                 subFkey_Function()
 
-            Case 1                                            '----------新規モード
+            Case 新規                                            '----------新規モード
                 fncChangeBackColor(gcolB新規)                             'BackColor変更
 
                 lbl処理区分.Text = "[ 新規処理 ]"
@@ -440,22 +440,22 @@ Partial Public Class mFrmLD1001
 
                 ' F2 (automatic numbering) is offered only when gintNewKokyakuCD is 1.
                 If gintNewKokyakuCD = 1 Then
-                    Fkey(2) = True
+                    Fkey(F採番) = True
                 End If
                 subFkey_Function()
 
-                CntFP.mcntFPstrB_NAME(11) = "移行顧客"
-                Fkey(11) = False
+                CntFP.mcntFPstrB_NAME(F検索) = "移行顧客"
+                Fkey(F検索) = False
                 subFkey_Function()
 
                 ' F22 is offered only when a code is entered and the point change type is 1 or 2.
                 If Trim(txt顧客コード.Text) <> Nothing Then
                     If gintPoint_ChgType = 1 Or gintPoint_ChgType = 2 Then
-                        Fkey(22) = True
+                        Fkey(Fﾎﾟｲﾝﾄ換算) = True
                     End If
                     subFkey_Function()
                 End If
-            Case 2                                             '----------変更モード
+            Case 変更                                             '----------変更モード
 
                 fncChangeBackColor(gcolB変更)                             'BackColor変更
 
@@ -465,18 +465,18 @@ Partial Public Class mFrmLD1001
 
                 txt削除日.ReadOnly = False
 
-                CntFP.mcntFPstrB_NAME(11) = "顧客検索"
-                Fkey(11) = True
+                CntFP.mcntFPstrB_NAME(F検索) = "顧客検索"
+                Fkey(F検索) = True
                 subFkey_Function()
 
 
                 If Trim(txt顧客コード.Text) <> Nothing Then
                     If gintPoint_ChgType = 1 Or gintPoint_ChgType = 2 Then
-                        Fkey(22) = True
+                        Fkey(Fﾎﾟｲﾝﾄ換算) = True
                     End If
                     subFkey_Function()
                 End If
-            Case 3                                         '----------削除モード
+            Case 削除                                         '----------削除モード
 
                 fncChangeBackColor(gcolB削除)                             'BackColor変更
 
@@ -486,8 +486,8 @@ Partial Public Class mFrmLD1001
 
                 txt削除日.ReadOnly = True
 
-                CntFP.mcntFPstrB_NAME(11) = "顧客検索"
-                Fkey(11) = True
+                CntFP.mcntFPstrB_NAME(F検索) = "顧客検索"
+                Fkey(F検索) = True
                 subFkey_Function()
 
                 ' F20 (erase) is offered only when gintKMF_ELASE is 1 and no customer code is
@@ -495,13 +495,13 @@ Partial Public Class mFrmLD1001
                 If gintKMF_ELASE = 1 Then
                     If Trim(txt顧客コード.Text) = Nothing Then
 
-                        Fkey(20) = True
+                        Fkey(F消去) = True
                         subFkey_Function()
 
                     End If
                 End If
 
-            Case 7                                         '----------消去モード
+            Case 消去                                         '----------消去モード
 
                 fncChangeBackColor(Color.LightCoral)                             'BackColor変更
 
@@ -509,9 +509,9 @@ Partial Public Class mFrmLD1001
                 lbl処理区分.ForeColor = Color.Red
 
                 ' The single subFkey_Function call below applies both the F11 and the F9 change.
-                Fkey(11) = False
+                Fkey(F検索) = False
 
-                Fkey(9) = True
+                Fkey(F出力) = True
                 subFkey_Function()
 
         End Select

@@ -444,7 +444,7 @@ Partial Public Class mFrmLD1001
 
         '基本タブの選択
         Tab顧客.Enabled = False
-        Tab顧客.SelectedIndex = 0
+        Tab顧客.SelectedIndex = C_メインTab
 
         'チェック開始
         mblnChk_Cancel = False

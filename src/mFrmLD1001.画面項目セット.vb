@@ -37,11 +37,11 @@ Partial Class mFrmLD1001
                 ' Item 1 has no control and no level test, so KMF slot 1 is True after every call
                 ' whatever the setup holds. From here on, the KMF slot a case raises is fixed in
                 ' its code and is usually not its item number.
-                Case 1
+                Case C_会社
                     gobjKmf.mbln有効(intCnt) = True
 
                 ' Item 2. When the level test passes, KMF slot 3 is raised.
-                Case 2 '---- 顧客コード
+                Case C_顧客 '---- 顧客コード
                     ' The controls are hidden before the level test. So if this method runs again
                     ' under a stricter terminal or staff level, nothing shown by an earlier run
                     ' stays visible. Every case below starts this way.
@@ -82,7 +82,7 @@ Partial Class mFrmLD1001
 
                 ' Item 3 raises KMF slot 80, the last slot of the array, and counts toward the
                 ' Main marker.
-                Case 3 '---- 登録日
+                Case C_登録日 '---- 登録日
                     lbl登録日.Visible = False
                     txt登録日.Visible = False
                     gobjKmf.mbln有効(80) = False
@@ -119,7 +119,7 @@ Partial Class mFrmLD1001
 
                 ' Item 4 raises KMF slot 48, counts toward the Main marker, and uses the same
                 ' 22-pixel stacked layout as item 3.
-                Case 4 '---- 最終買上日
+                Case C_最終買上日 '---- 最終買上日
                     lbl最終買上日.Visible = False
                     txt最終買上日.Visible = False
                     gobjKmf.mbln有効(48) = False
@@ -146,7 +146,7 @@ Partial Class mFrmLD1001
 
                 ' Item 5 raises KMF slot 53, counts toward the Main marker, and uses the stacked
                 ' layout of items 3 and 4.
-                Case 5 '---- 削除日
+                Case C_削除日 '---- 削除日
                     lbl削除日.Visible = False
                     txt削除日.Visible = False
                     gobjKmf.mbln有効(53) = False
@@ -171,7 +171,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 6 raises KMF slot 2 and counts toward the Main marker.
-                Case 6 '---- 履歴コード
+                Case C_履歴 '---- 履歴コード
                     lbl履歴コード.Visible = False
                     lbl履歴名前.Visible = False
                     ' mblnChk_Cancel is set before the level test, so it becomes True whenever
@@ -209,7 +209,7 @@ Partial Class mFrmLD1001
 
                 ' Item 7 raises KMF slot 4, counts toward the Main marker, and sets mblnChk_Cancel
                 ' before its level test as item 6 does.
-                Case 7 '---- 顧客名
+                Case C_顧客名 '---- 顧客名
                     lbl顧客名.Visible = False
                     mblnChk_Cancel = True
                     txt顧客名.Visible = False
@@ -238,7 +238,7 @@ Partial Class mFrmLD1001
 
                 ' Item 8 raises KMF slot 5, counts toward the Main marker, and also sets
                 ' mblnChk_Cancel before its level test.
-                Case 8 '---- カナ名
+                Case C_カナ '---- カナ名
                     lblカナ名.Visible = False
                     mblnChk_Cancel = True
                     txtカナ名.Visible = False
@@ -264,7 +264,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 9 raises KMF slot 6 and counts toward the Main marker.
-                Case 9 '---- 電話番号
+                Case C_電話番号 '---- 電話番号
                     lbl電話番号.Visible = False
                     txt電話番号.Visible = False
                     gobjKmf.mbln有効(6) = False
@@ -290,7 +290,7 @@ Partial Class mFrmLD1001
 
                 ' Item 10 raises KMF slot 8. Unlike items 9 and 11 beside it, it counts toward the
                 ' Etc marker, not the Main marker.
-                Case 10 '---- ＦＡＸ番号
+                Case C_FAX番号 '---- ＦＡＸ番号
                     lblFAX番号.Visible = False
                     txtFAX番号.Visible = False
                     gobjKmf.mbln有効(8) = False
@@ -316,7 +316,7 @@ Partial Class mFrmLD1001
 
                 ' Item 11 raises KMF slot 7, so items 10 and 11 use slots 8 and 7, in reverse of
                 ' item order. It counts toward the Main marker.
-                Case 11 '---- ＰＨＳ番号
+                Case C_携帯番号 '---- ＰＨＳ番号
                     lbl携帯番号.Visible = False
                     txt携帯番号.Visible = False
                     gobjKmf.mbln有効(7) = False
@@ -342,7 +342,7 @@ Partial Class mFrmLD1001
 
                 ' Item 12 raises KMF slot 9 and counts toward the Etc marker. Its label text is
                 ' not taken from the setup, so the label keeps whatever text it already has.
-                Case 12 '---- Ｅ－Ｍａｉｌ
+                Case C_メール '---- Ｅ－Ｍａｉｌ
                     lblメールアドレス.Visible = False
                     txtメールアドレス.Visible = False
                     gobjKmf.mbln有効(9) = False
@@ -367,7 +367,7 @@ Partial Class mFrmLD1001
 
                 ' Item 13 raises KMF slot 10 and counts toward the Etc marker. Like item 12, its
                 ' label text is not taken from the setup.
-                Case 13 '---- Ｅ－Ｍａｉｌ１
+                Case C_メール1 '---- Ｅ－Ｍａｉｌ１
                     lblメールアドレス１.Visible = False
                     txtメールアドレス１.Visible = False
                     gobjKmf.mbln有効(10) = False
@@ -392,7 +392,7 @@ Partial Class mFrmLD1001
 
 
                 ' Item 14 raises KMF slot 11 and counts toward the Main marker.
-                Case 14 '---- 郵便番号
+                Case C_郵便番号 '---- 郵便番号
                     lbl郵便番号.Visible = False
                     txt郵便番号.Visible = False
                     gobjKmf.mbln有効(11) = False
@@ -417,7 +417,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 15 raises KMF slot 12 and counts toward the Main marker.
-                Case 15 '---- 住所１
+                Case C_住所1 '---- 住所１
                     lbl住所１.Visible = False
                     txt住所１.Visible = False
                     gobjKmf.mbln有効(12) = False
@@ -442,7 +442,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 16 raises KMF slot 13 and counts toward the Main marker.
-                Case 16 '---- 住所２
+                Case C_住所2 '---- 住所２
                     lbl住所２.Visible = False
                     txt住所２.Visible = False
                     gobjKmf.mbln有効(13) = False
@@ -467,7 +467,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 17 raises KMF slot 14 and counts toward the Main marker.
-                Case 17 '---- 住所３
+                Case C_住所3 '---- 住所３
                     lbl住所３.Visible = False
                     txt住所３.Visible = False
                     gobjKmf.mbln有効(14) = False
@@ -493,7 +493,7 @@ Partial Class mFrmLD1001
 
                 ' Item 18 raises KMF slot 15 and counts toward the Etc marker. It has three
                 ' controls on one row: the label at Pos1, the box at Pos2 and lbl親番号名 at Pos3.
-                Case 18 '---- 親番号
+                Case C_親番号 '---- 親番号
                     lbl親番号.Visible = False
                     txt親番号.Visible = False
                     lbl親番号名.Visible = False
@@ -524,7 +524,7 @@ Partial Class mFrmLD1001
 
                 ' Item 19 raises KMF slot 16 and counts toward the Main marker. lbl加入店名 is hidden
                 ' and shown together with the box and placed at Pos3 on the same row.
-                Case 19  '-- 加入店
+                Case C_加入店  '-- 加入店
                     lbl加入店.Visible = False
                     txt加入店.Visible = False
                     lbl加入店名.Visible = False
@@ -554,7 +554,7 @@ Partial Class mFrmLD1001
 
                 ' Item 20 raises KMF slot 17 and counts toward the Etc marker. lbl担当者名 follows the
                 ' box at Pos3 and is hidden and shown with it.
-                Case 20 '---- 担当者
+                Case C_担当者 '---- 担当者
                     lbl担当者.Visible = False
                     txt担当者.Visible = False
                     lbl担当者名.Visible = False
@@ -584,7 +584,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 21 raises KMF slot 19 and counts toward the Main marker.
-                Case 21 '---- 入会日
+                Case C_入会日 '---- 入会日
                     lbl入会日.Visible = False
                     txt入会日.Visible = False
                     gobjKmf.mbln有効(19) = False
@@ -612,7 +612,7 @@ Partial Class mFrmLD1001
 
                 ' Item 22 raises KMF slot 18 and counts toward the Etc marker. So items 21 and 22
                 ' use slots 19 and 18, in reverse of item order. lbl紹介者名 sits at Pos3.
-                Case 22 '---- 紹介者
+                Case C_紹介者 '---- 紹介者
                     lbl紹介者.Visible = False
                     txt紹介者.Visible = False
                     lbl紹介者名.Visible = False
@@ -642,7 +642,7 @@ Partial Class mFrmLD1001
 
                 ' Item 23 is a single check box that carries its own caption, so only Pos1 is used
                 ' for its Left. It raises KMF slot 32 and counts toward the Main marker.
-                Case 23 '---- 買上履歴集計
+                Case C_買上集計 '---- 買上履歴集計
                     chk買上履歴集計.Visible = False
                     gobjKmf.mbln有効(32) = False
                     mbln有効(intCnt) = False
@@ -664,7 +664,7 @@ Partial Class mFrmLD1001
 
                 ' Item 24 raises KMF slot 33 and counts toward the Main marker. lblDMコメント is
                 ' hidden and shown with the box and sits at Pos3.
-                Case 24 '---- ＤＭ
+                Case C_DM送付 '---- ＤＭ
                     lblDM.Visible = False
                     txtDM.Visible = False
                     lblDMコメント.Visible = False
@@ -694,7 +694,7 @@ Partial Class mFrmLD1001
 
                 ' Item 25 is a check box with its own caption, placed at Pos1. It raises KMF slot
                 ' 34 and counts toward the Main marker.
-                Case 25 '---- メール送付
+                Case C_メール送付 '---- メール送付
                     chkメール送付.Visible = False
                     gobjKmf.mbln有効(34) = False
                     mbln有効(intCnt) = False
@@ -716,7 +716,7 @@ Partial Class mFrmLD1001
                 ' Item 26 raises no KMF slot and updates no section marker. It also sets no tab
                 ' index or tab stop, so the box keeps the Tab settings it already has. Only its
                 ' visibility, caption, position and screen flag are set here.
-                Case 26 '---- 顧客名属性
+                Case C_顧客名属性 '---- 顧客名属性
                     lbl顧客名属性.Visible = False
                     txt顧客名属性.Visible = False
                     'ｺﾝﾄﾛｰｰﾙの有無で判定をするため、「無効」ではなく「削除」に初期化する
@@ -735,7 +735,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 27 raises KMF slot 22 and counts toward the Main marker.
-                Case 27 '---- 生年月日
+                Case C_生年月日 '---- 生年月日
                     lbl生年月日.Visible = False
                     txt生年月日.Visible = False
                     gobjKmf.mbln有効(22) = False
@@ -761,7 +761,7 @@ Partial Class mFrmLD1001
 
                 ' Item 28 raises KMF slot 20 and counts toward the Main marker. lbl性別コメント sits at
                 ' Pos3 on the same row.
-                Case 28 '---- 性別
+                Case C_性別 '---- 性別
                     lbl性別.Visible = False
                     txt性別.Visible = False
                     lbl性別コメント.Visible = False
@@ -790,7 +790,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 29 raises KMF slot 21. It is the first item counted toward the Attr marker.
-                Case 29 '---- 結婚
+                Case C_結婚 '---- 結婚
                     lbl結婚.Visible = False
                     txt結婚.Visible = False
                     lbl結婚コメント.Visible = False
@@ -819,7 +819,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 30 raises KMF slot 23 and counts toward the Attr marker.
-                Case 30 '---- 職業
+                Case C_職業 '---- 職業
                     lbl職業.Visible = False
                     txt職業.Visible = False
                     lbl職業名.Visible = False
@@ -849,7 +849,7 @@ Partial Class mFrmLD1001
 
                 ' Item 31 raises KMF slot 24 and counts toward the Attr marker. lbl地区名 sits at
                 ' Pos3.
-                Case 31 '---- 地区
+                Case C_地区 '---- 地区
                     lbl地区.Visible = False
                     txt地区.Visible = False
                     lbl地区名.Visible = False
@@ -878,7 +878,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 32 raises KMF slot 25 and counts toward the Attr marker.
-                Case 32 '---- ランク
+                Case C_ランク '---- ランク
                     lblランク.Visible = False
                     txtランク.Visible = False
                     gobjKmf.mbln有効(25) = False
@@ -904,7 +904,7 @@ Partial Class mFrmLD1001
 
                 ' Items 33 to 38 share one shape. They raise KMF slots 26 to 31 in item order and
                 ' count toward the Attr marker, each with its name label at Pos3.
-                Case 33 '---- 自由１
+                Case C_自由1 '---- 自由１
                     lbl自由１.Visible = False
                     txt自由１.Visible = False
                     lbl自由名１.Visible = False
@@ -933,7 +933,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 34 raises KMF slot 27.
-                Case 34 '---- 自由２
+                Case C_自由2 '---- 自由２
                     lbl自由２.Visible = False
                     txt自由２.Visible = False
                     lbl自由名２.Visible = False
@@ -962,7 +962,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 35 raises KMF slot 28.
-                Case 35 '---- 自由３
+                Case C_自由3 '---- 自由３
                     lbl自由３.Visible = False
                     txt自由３.Visible = False
                     lbl自由名３.Visible = False
@@ -991,7 +991,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 36 raises KMF slot 29.
-                Case 36 '---- 自由４
+                Case C_自由4 '---- 自由４
                     lbl自由４.Visible = False
                     txt自由４.Visible = False
                     lbl自由名４.Visible = False
@@ -1020,7 +1020,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 37 raises KMF slot 30.
-                Case 37 '---- 自由５
+                Case C_自由5 '---- 自由５
                     lbl自由５.Visible = False
                     txt自由５.Visible = False
                     lbl自由名５.Visible = False
@@ -1049,7 +1049,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 38 raises KMF slot 31.
-                Case 38 '---- 自由６
+                Case C_自由6 '---- 自由６
                     lbl自由６.Visible = False
                     txt自由６.Visible = False
                     lbl自由名６.Visible = False
@@ -1079,7 +1079,7 @@ Partial Class mFrmLD1001
 
                 ' Item 39, like item 26, raises no KMF slot and sets no tab index or tab stop.
                 ' Unlike item 26, its mintIndex still counts toward the Kake marker.
-                Case 39 '---- 顧客名売掛
+                Case C_顧客名売掛 '---- 顧客名売掛
                     lbl顧客名売掛.Visible = False
                     txt顧客名売掛.Visible = False
                     'ｺﾝﾄﾛｰｰﾙの有無で判定をするため、「無効」ではなく「削除」にしておく
@@ -1104,7 +1104,7 @@ Partial Class mFrmLD1001
 
                 ' Item 40 is a check box with its own caption, placed at Pos1. It raises KMF slot
                 ' 36 and counts toward the Kake marker.
-                Case 40 '---- 売掛
+                Case C_売掛 '---- 売掛
                     chk売掛.Visible = False
                     gobjKmf.mbln有効(36) = False
                     mbln有効(intCnt) = False
@@ -1126,7 +1126,7 @@ Partial Class mFrmLD1001
 
                 ' Item 41 raises KMF slot 37 and counts toward the Kake marker. lbl売掛親名 follows
                 ' the box at Pos3.
-                Case 41 '---- 売掛親コード
+                Case C_売掛親コード '---- 売掛親コード
                     lbl売掛親コード.Visible = False
                     txt売掛親コード.Visible = False
                     lbl売掛親名.Visible = False
@@ -1155,7 +1155,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 42 raises KMF slot 47 and counts toward the Kake marker.
-                Case 42  '----得意先
+                Case C_得意先  '----得意先
                     lbl得意先.Visible = False
                     txt得意先.Visible = False
                     gobjKmf.mbln有効(47) = False
@@ -1180,7 +1180,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 43 raises KMF slot 38 and counts toward the Kake marker.
-                Case 43 '---- 限度額
+                Case C_限度額 '---- 限度額
                     lbl限度額.Visible = False
                     txt限度額.Visible = False
                     gobjKmf.mbln有効(38) = False
@@ -1207,7 +1207,7 @@ Partial Class mFrmLD1001
                 ' Item 44 raises KMF slot 39 and counts toward the Kake marker. It also places two
                 ' column titles: lblタイトル０ above the row label at Pos1 and lblタイトル１ above the box
                 ' at Pos2.
-                Case 44 '---- 締日１
+                Case C_締日1 '---- 締日１
                     lblタイトル０.Visible = False
                     lblタイトル１.Visible = False
                     lbl締日.Visible = False
@@ -1244,7 +1244,7 @@ Partial Class mFrmLD1001
 
                 ' Item 45 raises KMF slot 40 and counts toward the Kake marker. lblサイト's text is
                 ' not taken from the setup.
-                Case 45 '---- サイト１
+                Case C_サイト1 '---- サイト１
                     lblサイト.Visible = False
                     txtサイト１.Visible = False
                     gobjKmf.mbln有効(40) = False
@@ -1270,7 +1270,7 @@ Partial Class mFrmLD1001
                 ' Items 46, 48 and 50 are the second to fourth closing-day boxes and raise KMF
                 ' slots 41, 43 and 45. Each title takes the same Pos2 as its box and sits 22
                 ' pixels above it, so the title and the box share a column.
-                Case 46 '---- 締日２
+                Case C_締日2 '---- 締日２
                     lblタイトル２.Visible = False
                     txt締日２.Visible = False
                     gobjKmf.mbln有効(41) = False
@@ -1296,7 +1296,7 @@ Partial Class mFrmLD1001
 
                 ' Items 47, 49 and 51 are boxes with no label of their own and raise KMF slots 42,
                 ' 44 and 46. They are placed by Pos2 alone and count toward the Kake marker.
-                Case 47 '---- サイト２
+                Case C_サイト2 '---- サイト２
                     txtサイト２.Visible = False
                     gobjKmf.mbln有効(42) = False
                     mbln有効(intCnt) = False
@@ -1316,7 +1316,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 48 raises KMF slot 43, with its title above the box as in item 46.
-                Case 48  '---- 締日３
+                Case C_締日3  '---- 締日３
                     lblタイトル３.Visible = False
                     txt締日３.Visible = False
                     gobjKmf.mbln有効(43) = False
@@ -1340,7 +1340,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 49 raises KMF slot 44 and has only a box, as in item 47.
-                Case 49 '---- サイト３
+                Case C_サイト3 '---- サイト３
                     txtサイト３.Visible = False
                     gobjKmf.mbln有効(44) = False
                     mbln有効(intCnt) = False
@@ -1360,7 +1360,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 50 raises KMF slot 45, with its title above the box as in item 46.
-                Case 50 '---- 締日４
+                Case C_締日4 '---- 締日４
                     lblタイトル４.Visible = False
                     txt締日４.Visible = False
                     gobjKmf.mbln有効(45) = False
@@ -1385,7 +1385,7 @@ Partial Class mFrmLD1001
 
                 ' Item 51 raises KMF slot 46 and has only a box. It is the last item counted
                 ' toward the Kake marker.
-                Case 51 '---- サイト４
+                Case C_サイト4 '---- サイト４
                     txtサイト４.Visible = False
                     gobjKmf.mbln有効(46) = False
                     mbln有効(intCnt) = False
@@ -1406,7 +1406,7 @@ Partial Class mFrmLD1001
 
                 ' Item 52, like items 26 and 39, raises no KMF slot and sets no tab index or tab
                 ' stop. Its mintIndex counts toward the Etc marker.
-                Case 52 '顧客名その他
+                Case C_顧客名その他 '顧客名その他
                     lbl顧客名その他.Visible = False
                     txt顧客名その他.Visible = False
                     mbln有効(intCnt) = False
@@ -1427,7 +1427,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 53 raises KMF slot 35 and counts toward the Etc marker.
-                Case 53 '---- 売価区分
+                Case C_売価区分 '---- 売価区分
                     lbl売価区分.Visible = False
                     txt売価区分.Visible = False
                     gobjKmf.mbln有効(35) = False
@@ -1452,7 +1452,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 54 raises KMF slot 49 and counts toward the Etc marker.
-                Case 54 '---- 最終ポイント更新日
+                Case C_最終ポイント日 '---- 最終ポイント更新日
                     lbl最終ポイント更新日.Visible = False
                     txt最終ﾎﾟｲﾝﾄ更新日.Visible = False
                     gobjKmf.mbln有効(49) = False
@@ -1477,7 +1477,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 55 raises KMF slot 50 and counts toward the Etc marker.
-                Case 55 '---- 最終ポイント
+                Case C_最終ポイント '---- 最終ポイント
                     lbl最終ﾎﾟｲﾝﾄ.Visible = False
                     txt最終ﾎﾟｲﾝﾄ.Visible = False
                     gobjKmf.mbln有効(50) = False
@@ -1502,7 +1502,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 56 raises KMF slot 51 and counts toward the Main marker.
-                Case 56 '---- 備、　考
+                Case C_備考 '---- 備、　考
                     lbl備考.Visible = False
                     txt備考.Visible = False
                     gobjKmf.mbln有効(51) = False
@@ -1527,7 +1527,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 57 raises KMF slot 54 and counts toward the Attr marker.
-                Case 57 '---- ポイントランク
+                Case C_ポイントランク '---- ポイントランク
                     lblポイントランク.Visible = False
                     txtポイントランク.Visible = False
                     gobjKmf.mbln有効(54) = False
@@ -1552,7 +1552,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 58 raises KMF slot 52 and counts toward the Etc marker.
-                Case 58 '---- 最終ポイント時間
+                Case C_最終ポイント時 '---- 最終ポイント時間
                     lbl最終ポイント時間.Visible = False
                     txt最終ポイント時間.Visible = False
                     gobjKmf.mbln有効(52) = False
@@ -1577,7 +1577,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 59 raises KMF slot 55 and counts toward the Main marker.
-                Case 59 '---- 有効日
+                Case C_有効日 '---- 有効日
                     lbl有効日.Visible = False
                     txt有効日.Visible = False
                     gobjKmf.mbln有効(55) = False
@@ -1602,7 +1602,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 60 raises KMF slot 56 and counts toward the Etc marker.
-                Case 60 '---- 預りポイント
+                Case C_預りポイント '---- 預りポイント
                     lbl預りポイント.Visible = False
                     txt預りポイント.Visible = False
                     gobjKmf.mbln有効(56) = False
@@ -1628,7 +1628,7 @@ Partial Class mFrmLD1001
 
                 ' Item 61 raises KMF slot 57 and counts toward the Etc marker. lblカード名 sits at
                 ' Pos3 on the same row.
-                Case 61 '---- ご利用カード
+                Case C_利用カード '---- ご利用カード
 
                     lblご利用カード.Visible = False
                     lblカード名.Visible = False
@@ -1659,7 +1659,7 @@ Partial Class mFrmLD1001
 
                 ' Items 62 to 69 each set mblnChk_Cancel before their level test and count toward
                 ' the Main marker. Item 62 raises KMF slot 58.
-                Case 62 '---- レシピ電話
+                Case C_RTEL '---- レシピ電話
                     lblRTEL.Visible = False
                     mblnChk_Cancel = True
                     txtRTEL.Visible = False
@@ -1685,7 +1685,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 63 raises KMF slot 59.
-                Case 63 '--- レシピカナ
+                Case C_RKANA '--- レシピカナ
                     lblRKANA.Visible = False
                     mblnChk_Cancel = True
                     txtRKANA.Visible = False
@@ -1711,7 +1711,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 64 raises KMF slot 60.
-                Case 64 '----  レシピ名
+                Case C_RNAME '----  レシピ名
                     lblRNAME.Visible = False
                     mblnChk_Cancel = True
                     txtRNAME.Visible = False
@@ -1737,7 +1737,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 65 raises KMF slot 61.
-                Case 65 '---- レシピ郵便番号
+                Case C_RZIP '---- レシピ郵便番号
                     lblRZIP.Visible = False
                     mblnChk_Cancel = True
                     txtRZIP.Visible = False
@@ -1763,7 +1763,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 66 raises KMF slot 62.
-                Case 66 '---- レシピ住所
+                Case C_RADDR1 '---- レシピ住所
                     lblRADDR1.Visible = False
                     mblnChk_Cancel = True
                     txtRADDR1.Visible = False
@@ -1788,7 +1788,7 @@ Partial Class mFrmLD1001
                         End If
                     End If
                 ' Item 67 raises KMF slot 63.
-                Case 67 '--- レシピ住所2
+                Case C_RADDR2 '--- レシピ住所2
                     lblRADDR2.Visible = False
                     mblnChk_Cancel = True
                     txtRADDR2.Visible = False
@@ -1814,7 +1814,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 68 raises KMF slot 64.
-                Case 68 '---- レシピダイレクト
+                Case C_DMSW '---- レシピダイレクト
                     lblDMSW.Visible = False
                     mblnChk_Cancel = True
                     txtDMSW.Visible = False
@@ -1840,7 +1840,7 @@ Partial Class mFrmLD1001
                     End If
                 ' Item 69 raises KMF slot 72, not 65, because slot 65 belongs to item 70. It still
                 ' counts toward the Main marker.
-                Case 69 'MEMO2
+                Case C_MEMO2 'MEMO2
                     lblMEMO2.Visible = False
                     mblnChk_Cancel = True
                     txtMEMO2.Visible = False
@@ -1867,7 +1867,7 @@ Partial Class mFrmLD1001
 
                 ' Items 70 to 74 raise KMF slots 65 to 69 in item order and count toward the Attr
                 ' marker.
-                Case 70 '---- サイズマーク１
+                Case C_SIZE1 '---- サイズマーク１
                     lblSIZE1.Visible = False
                     txtSIZE1.Visible = False
                     gobjKmf.mbln有効(65) = False
@@ -1892,7 +1892,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 71 raises KMF slot 66.
-                Case 71 '---- サイズマーク２
+                Case C_SIZE2 '---- サイズマーク２
                     lblSIZE2.Visible = False
                     txtSIZE2.Visible = False
                     gobjKmf.mbln有効(66) = False
@@ -1917,7 +1917,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 72 raises KMF slot 67.
-                Case 72 '---- サイズマーク３
+                Case C_SIZE3 '---- サイズマーク３
                     lblSIZE3.Visible = False
                     txtSIZE3.Visible = False
                     gobjKmf.mbln有効(67) = False
@@ -1942,7 +1942,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 73 raises KMF slot 68.
-                Case 73 '---- サイズマーク４
+                Case C_SIZE4 '---- サイズマーク４
                     lblSIZE4.Visible = False
                     txtSIZE4.Visible = False
                     gobjKmf.mbln有効(68) = False
@@ -1967,7 +1967,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 74 raises KMF slot 69.
-                Case 74 '---- サイズマーク５
+                Case C_SIZE5 '---- サイズマーク５
                     lblSIZE5.Visible = False
                     txtSIZE5.Visible = False
                     gobjKmf.mbln有効(69) = False
@@ -1992,7 +1992,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 75 raises KMF slot 70 and counts toward the Attr marker.
-                Case 75 '---- パーキング
+                Case C_PARKING '---- パーキング
                     lblPARKING.Visible = False
                     txtPARKING.Visible = False
                     gobjKmf.mbln有効(70) = False
@@ -2017,7 +2017,7 @@ Partial Class mFrmLD1001
                     End If
 
                 ' Item 76 raises KMF slot 71 and counts toward the Attr marker.
-                Case 76 '---- 領収書区分
+                Case C_RYOSYU '---- 領収書区分
                     lblRYOSYU.Visible = False
                     txtRYOSYU.Visible = False
                     gobjKmf.mbln有効(71) = False
@@ -2043,7 +2043,7 @@ Partial Class mFrmLD1001
 
                 ' Item 77 raises KMF slot 73 and counts toward the Attr marker. It is the last
                 ' Case, so any item number above 77 changes nothing.
-                Case 77  '//UTANTO
+                Case C_UTANTO  '//UTANTO
                     lblUTANTO.Visible = False
                     txtUTANTO.Visible = False
                     gobjKmf.mbln有効(73) = False

@@ -234,96 +234,96 @@ Partial Public Class mFrmLD1001
 
         '初期処理
         '項目コントロールを指定
-        cntTextBox(1) = Nothing
+        cntTextBox(C_会社) = Nothing
         ' The array index is the item number, so slots may be assigned in any order. Slots 1, 23,
         ' 25 and 40 are left empty.
-        cntTextBox(2) = txt顧客コード
-        cntTextBox(3) = txt登録日
-        cntTextBox(4) = txt最終買上日
-        cntTextBox(5) = txt削除日
-        cntTextBox(6) = txt履歴コード
-        cntTextBox(7) = txt顧客名
-        cntTextBox(8) = txtカナ名
-        cntTextBox(9) = txt電話番号
-        cntTextBox(10) = txtFAX番号
+        cntTextBox(C_顧客) = txt顧客コード
+        cntTextBox(C_登録日) = txt登録日
+        cntTextBox(C_最終買上日) = txt最終買上日
+        cntTextBox(C_削除日) = txt削除日
+        cntTextBox(C_履歴) = txt履歴コード
+        cntTextBox(C_顧客名) = txt顧客名
+        cntTextBox(C_カナ) = txtカナ名
+        cntTextBox(C_電話番号) = txt電話番号
+        cntTextBox(C_FAX番号) = txtFAX番号
 
-        cntTextBox(11) = txt携帯番号
-        cntTextBox(12) = txtメールアドレス
-        cntTextBox(13) = txtメールアドレス１
-        cntTextBox(14) = txt郵便番号
-        cntTextBox(15) = txt住所１
-        cntTextBox(16) = txt住所２
-        cntTextBox(17) = txt住所３
-        cntTextBox(18) = txt親番号
-        cntTextBox(19) = txt加入店
-        cntTextBox(20) = txt担当者
+        cntTextBox(C_携帯番号) = txt携帯番号
+        cntTextBox(C_メール) = txtメールアドレス
+        cntTextBox(C_メール1) = txtメールアドレス１
+        cntTextBox(C_郵便番号) = txt郵便番号
+        cntTextBox(C_住所1) = txt住所１
+        cntTextBox(C_住所2) = txt住所２
+        cntTextBox(C_住所3) = txt住所３
+        cntTextBox(C_親番号) = txt親番号
+        cntTextBox(C_加入店) = txt加入店
+        cntTextBox(C_担当者) = txt担当者
 
-        cntTextBox(22) = txt紹介者
-        cntTextBox(21) = txt入会日
-        cntTextBox(23) = Nothing
-        cntTextBox(25) = Nothing
-        cntTextBox(26) = txt顧客名属性
+        cntTextBox(C_紹介者) = txt紹介者
+        cntTextBox(C_入会日) = txt入会日
+        cntTextBox(C_買上集計) = Nothing
+        cntTextBox(C_メール送付) = Nothing
+        cntTextBox(C_顧客名属性) = txt顧客名属性
 
-        cntTextBox(27) = txt生年月日
-        cntTextBox(28) = txt性別
-        cntTextBox(29) = txt結婚
-        cntTextBox(30) = txt職業
-        cntTextBox(31) = txt地区
-        cntTextBox(32) = txtランク
-        cntTextBox(33) = txt自由１
-        cntTextBox(34) = txt自由２
-        cntTextBox(35) = txt自由３
-        cntTextBox(36) = txt自由４
+        cntTextBox(C_生年月日) = txt生年月日
+        cntTextBox(C_性別) = txt性別
+        cntTextBox(C_結婚) = txt結婚
+        cntTextBox(C_職業) = txt職業
+        cntTextBox(C_地区) = txt地区
+        cntTextBox(C_ランク) = txtランク
+        cntTextBox(C_自由1) = txt自由１
+        cntTextBox(C_自由2) = txt自由２
+        cntTextBox(C_自由3) = txt自由３
+        cntTextBox(C_自由4) = txt自由４
 
-        cntTextBox(37) = txt自由５
-        cntTextBox(38) = txt自由６
-        cntTextBox(39) = txt顧客名売掛
-        cntTextBox(40) = Nothing
-        cntTextBox(41) = txt売掛親コード
-        cntTextBox(42) = txt得意先
-        cntTextBox(43) = txt限度額
-        cntTextBox(44) = txt締日１
-        cntTextBox(45) = txtサイト１
-        cntTextBox(46) = txt締日２
+        cntTextBox(C_自由5) = txt自由５
+        cntTextBox(C_自由6) = txt自由６
+        cntTextBox(C_顧客名売掛) = txt顧客名売掛
+        cntTextBox(C_売掛) = Nothing
+        cntTextBox(C_売掛親コード) = txt売掛親コード
+        cntTextBox(C_得意先) = txt得意先
+        cntTextBox(C_限度額) = txt限度額
+        cntTextBox(C_締日1) = txt締日１
+        cntTextBox(C_サイト1) = txtサイト１
+        cntTextBox(C_締日2) = txt締日２
 
-        cntTextBox(47) = txtサイト２
-        cntTextBox(48) = txt締日３
-        cntTextBox(49) = txtサイト３
-        cntTextBox(50) = txt締日４
-        cntTextBox(51) = txtサイト４
-        cntTextBox(52) = txt顧客名その他
-        cntTextBox(53) = txt売価区分
-        cntTextBox(54) = txt最終ﾎﾟｲﾝﾄ更新日
-        cntTextBox(55) = txt最終ﾎﾟｲﾝﾄ
-        cntTextBox(56) = txt備考
+        cntTextBox(C_サイト2) = txtサイト２
+        cntTextBox(C_締日3) = txt締日３
+        cntTextBox(C_サイト3) = txtサイト３
+        cntTextBox(C_締日4) = txt締日４
+        cntTextBox(C_サイト4) = txtサイト４
+        cntTextBox(C_顧客名その他) = txt顧客名その他
+        cntTextBox(C_売価区分) = txt売価区分
+        cntTextBox(C_最終ポイント日) = txt最終ﾎﾟｲﾝﾄ更新日
+        cntTextBox(C_最終ポイント) = txt最終ﾎﾟｲﾝﾄ
+        cntTextBox(C_備考) = txt備考
 
-        cntTextBox(57) = txtポイントランク
-        cntTextBox(58) = txt最終ポイント時間
-        cntTextBox(59) = txt有効日
-        cntTextBox(60) = txt預りポイント
-        cntTextBox(61) = txtご利用カード
-        cntTextBox(24) = txtDM
+        cntTextBox(C_ポイントランク) = txtポイントランク
+        cntTextBox(C_最終ポイント時) = txt最終ポイント時間
+        cntTextBox(C_有効日) = txt有効日
+        cntTextBox(C_預りポイント) = txt預りポイント
+        cntTextBox(C_利用カード) = txtご利用カード
+        cntTextBox(C_DM送付) = txtDM
 
-        cntTextBox(62) = txtRTEL
-        cntTextBox(63) = txtRKANA
-        cntTextBox(64) = txtRNAME
-        cntTextBox(65) = txtRZIP
-        cntTextBox(66) = txtRADDR1
-        cntTextBox(67) = txtRADDR2
-        cntTextBox(68) = txtDMSW
-
-
-        cntTextBox(69) = txtMEMO2
-        cntTextBox(70) = txtSIZE1
-        cntTextBox(71) = txtSIZE2
-        cntTextBox(72) = txtSIZE3
-        cntTextBox(73) = txtSIZE4
-        cntTextBox(74) = txtSIZE5
+        cntTextBox(C_RTEL) = txtRTEL
+        cntTextBox(C_RKANA) = txtRKANA
+        cntTextBox(C_RNAME) = txtRNAME
+        cntTextBox(C_RZIP) = txtRZIP
+        cntTextBox(C_RADDR1) = txtRADDR1
+        cntTextBox(C_RADDR2) = txtRADDR2
+        cntTextBox(C_DMSW) = txtDMSW
 
 
-        cntTextBox(75) = txtPARKING
-        cntTextBox(76) = txtRYOSYU
-        cntTextBox(77) = txtUTANTO
+        cntTextBox(C_MEMO2) = txtMEMO2
+        cntTextBox(C_SIZE1) = txtSIZE1
+        cntTextBox(C_SIZE2) = txtSIZE2
+        cntTextBox(C_SIZE3) = txtSIZE3
+        cntTextBox(C_SIZE4) = txtSIZE4
+        cntTextBox(C_SIZE5) = txtSIZE5
+
+
+        cntTextBox(C_PARKING) = txtPARKING
+        cntTextBox(C_RYOSYU) = txtRYOSYU
+        cntTextBox(C_UTANTO) = txtUTANTO
 
         'for文で項目数分セットする
         For i = 2 To mintMax_項目
@@ -338,11 +338,11 @@ Partial Public Class mFrmLD1001
             Else
                 ' The empty slots stand for check boxes, which only get the GotFocus handler.
                 Select Case i
-                    Case 23 ' 買上履歴集計
+                    Case C_買上集計 ' 買上履歴集計
                         AddHandler chk買上履歴集計.GotFocus, AddressOf CheckBox_GotFocus
-                    Case 25 'メール送付
+                    Case C_メール送付 'メール送付
                         AddHandler chkメール送付.GotFocus, AddressOf CheckBox_GotFocus
-                    Case 40 '売掛フラグ
+                    Case C_売掛 '売掛フラグ
                         AddHandler chk売掛.GotFocus, AddressOf CheckBox_GotFocus
                 End Select
             End If
@@ -366,109 +366,109 @@ Partial Public Class mFrmLD1001
 
         'ファンクションキー表示
         CntFP.mcntFPintF_FUNC(0) = True
-        CntFP.mcntFPintF_FUNC(1) = True
-        CntFP.mcntFPstrL_NAME(1) = "F" & 1
-        CntFP.mcntFPstrB_NAME(1) = "終了"
-        CntFP.mcntFPcolBColor(1) = Color.LightCoral
-        CntFP.mcntFPcolFColor(1) = Color.Black
+        CntFP.mcntFPintF_FUNC(F終了) = True
+        CntFP.mcntFPstrL_NAME(F終了) = "F" & 1
+        CntFP.mcntFPstrB_NAME(F終了) = "終了"
+        CntFP.mcntFPcolBColor(F終了) = Color.LightCoral
+        CntFP.mcntFPcolFColor(F終了) = Color.Black
 
-        CntFP.mcntFPintF_FUNC(3) = False
-        CntFP.mcntFPstrL_NAME(3) = "F" & 3
-        CntFP.mcntFPstrB_NAME(3) = "中止"
-        CntFP.mcntFPcolBColor(3) = Color.LightPink
-        CntFP.mcntFPcolFColor(3) = Color.Red
+        CntFP.mcntFPintF_FUNC(F中止) = False
+        CntFP.mcntFPstrL_NAME(F中止) = "F" & 3
+        CntFP.mcntFPstrB_NAME(F中止) = "中止"
+        CntFP.mcntFPcolBColor(F中止) = Color.LightPink
+        CntFP.mcntFPcolFColor(F中止) = Color.Red
 
-        CntFP.mcntFPintF_FUNC(5) = True
-        CntFP.mcntFPstrL_NAME(5) = "F" & 5
-        CntFP.mcntFPstrB_NAME(5) = "フリー"
-        CntFP.mcntFPcolBColor(5) = gcolBフリー
-        CntFP.mcntFPcolFColor(5) = gcolFフリー
+        CntFP.mcntFPintF_FUNC(Fフリー) = True
+        CntFP.mcntFPstrL_NAME(Fフリー) = "F" & 5
+        CntFP.mcntFPstrB_NAME(Fフリー) = "フリー"
+        CntFP.mcntFPcolBColor(Fフリー) = gcolBフリー
+        CntFP.mcntFPcolFColor(Fフリー) = gcolFフリー
 
-        CntFP.mcntFPintF_FUNC(6) = True
-        CntFP.mcntFPstrL_NAME(6) = "F" & 6
-        CntFP.mcntFPstrB_NAME(6) = "新規"
-        CntFP.mcntFPcolBColor(6) = gcolB新規
-        CntFP.mcntFPcolFColor(6) = gcolF新規
+        CntFP.mcntFPintF_FUNC(F新規) = True
+        CntFP.mcntFPstrL_NAME(F新規) = "F" & 6
+        CntFP.mcntFPstrB_NAME(F新規) = "新規"
+        CntFP.mcntFPcolBColor(F新規) = gcolB新規
+        CntFP.mcntFPcolFColor(F新規) = gcolF新規
 
-        CntFP.mcntFPintF_FUNC(7) = True
-        CntFP.mcntFPstrL_NAME(7) = "F" & 7
-        CntFP.mcntFPstrB_NAME(7) = "変更"
-        CntFP.mcntFPcolBColor(7) = gcolB変更
-        CntFP.mcntFPcolFColor(7) = gcolF変更
+        CntFP.mcntFPintF_FUNC(F変更) = True
+        CntFP.mcntFPstrL_NAME(F変更) = "F" & 7
+        CntFP.mcntFPstrB_NAME(F変更) = "変更"
+        CntFP.mcntFPcolBColor(F変更) = gcolB変更
+        CntFP.mcntFPcolFColor(F変更) = gcolF変更
 
-        CntFP.mcntFPintF_FUNC(8) = True
-        CntFP.mcntFPstrL_NAME(8) = "F" & 8
-        CntFP.mcntFPstrB_NAME(8) = "削除"
-        CntFP.mcntFPcolBColor(8) = gcolB削除
-        CntFP.mcntFPcolFColor(8) = gcolF削除
+        CntFP.mcntFPintF_FUNC(F削除) = True
+        CntFP.mcntFPstrL_NAME(F削除) = "F" & 8
+        CntFP.mcntFPstrB_NAME(F削除) = "削除"
+        CntFP.mcntFPcolBColor(F削除) = gcolB削除
+        CntFP.mcntFPcolFColor(F削除) = gcolF削除
 
-        CntFP.mcntFPintF_FUNC(9) = True
-        CntFP.mcntFPstrL_NAME(9) = "F" & 9
-        CntFP.mcntFPstrB_NAME(9) = "出力"
-        CntFP.mcntFPcolBColor(9) = gcolB印字
-        CntFP.mcntFPcolFColor(9) = gcolF印字
+        CntFP.mcntFPintF_FUNC(F出力) = True
+        CntFP.mcntFPstrL_NAME(F出力) = "F" & 9
+        CntFP.mcntFPstrB_NAME(F出力) = "出力"
+        CntFP.mcntFPcolBColor(F出力) = gcolB印字
+        CntFP.mcntFPcolFColor(F出力) = gcolF印字
 
-        CntFP.mcntFPintF_FUNC(10) = False
-        CntFP.mcntFPstrL_NAME(10) = "F" & 10
-        CntFP.mcntFPstrB_NAME(10) = "詳細"
-        CntFP.mcntFPcolBColor(10) = Color.LightGray
-        CntFP.mcntFPcolFColor(10) = Color.Black
+        CntFP.mcntFPintF_FUNC(F詳細) = False
+        CntFP.mcntFPstrL_NAME(F詳細) = "F" & 10
+        CntFP.mcntFPstrB_NAME(F詳細) = "詳細"
+        CntFP.mcntFPcolBColor(F詳細) = Color.LightGray
+        CntFP.mcntFPcolFColor(F詳細) = Color.Black
 
-        CntFP.mcntFPintF_FUNC(11) = False
-        CntFP.mcntFPstrL_NAME(11) = "F" & 11
-        CntFP.mcntFPstrB_NAME(11) = "顧客検索"
-        CntFP.mcntFPcolBColor(11) = Color.LightGray
-        CntFP.mcntFPcolFColor(11) = Color.Black
+        CntFP.mcntFPintF_FUNC(F検索) = False
+        CntFP.mcntFPstrL_NAME(F検索) = "F" & 11
+        CntFP.mcntFPstrB_NAME(F検索) = "顧客検索"
+        CntFP.mcntFPcolBColor(F検索) = Color.LightGray
+        CntFP.mcntFPcolFColor(F検索) = Color.Black
 
-        CntFP.mcntFPintF_FUNC(12) = False
-        CntFP.mcntFPstrL_NAME(12) = "F" & 12
-        CntFP.mcntFPstrB_NAME(12) = "実行"
-        CntFP.mcntFPcolBColor(12) = Color.WhiteSmoke
-        CntFP.mcntFPcolFColor(12) = Color.DarkGreen
+        CntFP.mcntFPintF_FUNC(F実行) = False
+        CntFP.mcntFPstrL_NAME(F実行) = "F" & 12
+        CntFP.mcntFPstrB_NAME(F実行) = "実行"
+        CntFP.mcntFPcolBColor(F実行) = Color.WhiteSmoke
+        CntFP.mcntFPcolFColor(F実行) = Color.DarkGreen
 
-        CntFP.mcntFPintF_FUNC(13) = True
+        CntFP.mcntFPintF_FUNC(F担当) = True
         ' Slots 13 to 24 hold a second key set labelled by key number minus 12. For example, slot
         ' 17 is shown as F5 and slot 23 as F11.
-        CntFP.mcntFPstrL_NAME(13) = "F" & 1
-        CntFP.mcntFPstrB_NAME(13) = "担当者"
-        CntFP.mcntFPcolBColor(13) = Color.LightGray
-        CntFP.mcntFPcolFColor(13) = Color.Black
+        CntFP.mcntFPstrL_NAME(F担当) = "F" & 1
+        CntFP.mcntFPstrB_NAME(F担当) = "担当者"
+        CntFP.mcntFPcolBColor(F担当) = Color.LightGray
+        CntFP.mcntFPcolFColor(F担当) = Color.Black
 
-        CntFP.mcntFPintF_FUNC(17) = True
-        CntFP.mcntFPstrL_NAME(17) = "F" & 5
-        CntFP.mcntFPstrB_NAME(17) = "設定"
-        CntFP.mcntFPcolBColor(17) = Color.LightGray
-        CntFP.mcntFPcolFColor(17) = Color.Black
+        CntFP.mcntFPintF_FUNC(F設定) = True
+        CntFP.mcntFPstrL_NAME(F設定) = "F" & 5
+        CntFP.mcntFPstrB_NAME(F設定) = "設定"
+        CntFP.mcntFPcolBColor(F設定) = Color.LightGray
+        CntFP.mcntFPcolFColor(F設定) = Color.Black
 
-        CntFP.mcntFPintF_FUNC(2) = False
-        CntFP.mcntFPstrL_NAME(2) = "F" & 2
-        CntFP.mcntFPstrB_NAME(2) = "自動採番"
-        CntFP.mcntFPcolBColor(2) = Color.White
-        CntFP.mcntFPcolFColor(2) = Color.DarkViolet
+        CntFP.mcntFPintF_FUNC(F採番) = False
+        CntFP.mcntFPstrL_NAME(F採番) = "F" & 2
+        CntFP.mcntFPstrB_NAME(F採番) = "自動採番"
+        CntFP.mcntFPcolBColor(F採番) = Color.White
+        CntFP.mcntFPcolFColor(F採番) = Color.DarkViolet
 
-        CntFP.mcntFPintF_FUNC(15) = False
-        CntFP.mcntFPstrL_NAME(15) = "F" & 3
-        CntFP.mcntFPstrB_NAME(15) = "郵便登録"
-        CntFP.mcntFPcolBColor(15) = Color.LightPink
-        CntFP.mcntFPcolFColor(15) = Color.Red
+        CntFP.mcntFPintF_FUNC(F郵便) = False
+        CntFP.mcntFPstrL_NAME(F郵便) = "F" & 3
+        CntFP.mcntFPstrB_NAME(F郵便) = "郵便登録"
+        CntFP.mcntFPcolBColor(F郵便) = Color.LightPink
+        CntFP.mcntFPcolFColor(F郵便) = Color.Red
 
-        CntFP.mcntFPintF_FUNC(23) = False
-        CntFP.mcntFPstrL_NAME(23) = "F" & 11
-        CntFP.mcntFPstrB_NAME(23) = "店舗ＤＭ"
-        CntFP.mcntFPcolBColor(23) = Color.LightGray
-        CntFP.mcntFPcolFColor(23) = Color.Black
+        CntFP.mcntFPintF_FUNC(F店舗ＤＭ) = False
+        CntFP.mcntFPstrL_NAME(F店舗ＤＭ) = "F" & 11
+        CntFP.mcntFPstrB_NAME(F店舗ＤＭ) = "店舗ＤＭ"
+        CntFP.mcntFPcolBColor(F店舗ＤＭ) = Color.LightGray
+        CntFP.mcntFPcolFColor(F店舗ＤＭ) = Color.Black
 
-        CntFP.mcntFPintF_FUNC(22) = False
-        CntFP.mcntFPstrL_NAME(22) = "F" & 10
-        CntFP.mcntFPstrB_NAME(22) = "P換算"
-        CntFP.mcntFPcolBColor(22) = gcolB印字
-        CntFP.mcntFPcolFColor(22) = Color.Red
+        CntFP.mcntFPintF_FUNC(Fﾎﾟｲﾝﾄ換算) = False
+        CntFP.mcntFPstrL_NAME(Fﾎﾟｲﾝﾄ換算) = "F" & 10
+        CntFP.mcntFPstrB_NAME(Fﾎﾟｲﾝﾄ換算) = "P換算"
+        CntFP.mcntFPcolBColor(Fﾎﾟｲﾝﾄ換算) = gcolB印字
+        CntFP.mcntFPcolFColor(Fﾎﾟｲﾝﾄ換算) = Color.Red
 
-        CntFP.mcntFPintF_FUNC(20) = False
-        CntFP.mcntFPstrL_NAME(20) = "F" & 8
-        CntFP.mcntFPstrB_NAME(20) = "消去"
-        CntFP.mcntFPcolBColor(20) = Color.LightCoral
-        CntFP.mcntFPcolFColor(20) = Color.Red
+        CntFP.mcntFPintF_FUNC(F消去) = False
+        CntFP.mcntFPstrL_NAME(F消去) = "F" & 8
+        CntFP.mcntFPstrB_NAME(F消去) = "消去"
+        CntFP.mcntFPcolBColor(F消去) = Color.LightCoral
+        CntFP.mcntFPcolFColor(F消去) = Color.Red
 
         ' Saves the enabled state of slots 1 to 24 into Fkey so subFkey_Function can restore it
         ' later. Slot 0 is not saved.
@@ -482,7 +482,7 @@ Partial Public Class mFrmLD1001
         mconCONTROL = txt顧客コード
 
         '処理区分
-        mint処理区分 = 0
+        mint処理区分 = フリー
         ' Processing mode starts at 0. It is replaced by the saved maintenance mode only when that
         ' mode is below 3.
         sub処理区分画面設定()

@@ -85,7 +85,7 @@ Partial Public Class mFrmLD1001
             Else
                 ' The first argument selects the name list: 90 for district, 91 to 96 for free
                 ' codes 1 to 6, and 1 for the card.
-                strName = fncGetSName(90, lngCode)
+                strName = fncGetSName(C_Main_地区, lngCode)
                 If strName = Nothing Then
                     lbl地区名.Text = "地区未登録"
                     mblnChk_Cancel = True
@@ -109,7 +109,7 @@ Partial Public Class mFrmLD1001
             If Not Int32.TryParse(txt自由１.Text, lngCode) OrElse lngCode = 0 Then
                 lbl自由名１.Text = Nothing
             Else
-                strName = fncGetSName(91, lngCode)
+                strName = fncGetSName(C_Main_自由1, lngCode)
                 If strName = Nothing Then
                     ' The message uses the caption configured for this free code. gstrFreeCode(0)
                     ' to (5) pair with free codes 1 to 6.
@@ -135,7 +135,7 @@ Partial Public Class mFrmLD1001
             If Not Int32.TryParse(txt自由２.Text, lngCode) OrElse lngCode = 0 Then
                 lbl自由名２.Text = Nothing
             Else
-                strName = fncGetSName(92, lngCode)
+                strName = fncGetSName(C_Main_自由2, lngCode)
                 If strName = Nothing Then
                     lbl自由名２.Text = gstrFreeCode(1) + "未登録"
                     mblnChk_Cancel = True
@@ -159,7 +159,7 @@ Partial Public Class mFrmLD1001
             If Not Int32.TryParse(txt自由３.Text, lngCode) OrElse lngCode = 0 Then
                 lbl自由名３.Text = Nothing
             Else
-                strName = fncGetSName(93, lngCode)
+                strName = fncGetSName(C_Main_自由3, lngCode)
                 If strName = Nothing Then
                     lbl自由名３.Text = gstrFreeCode(2) + "未登録"
                     mblnChk_Cancel = True
@@ -183,7 +183,7 @@ Partial Public Class mFrmLD1001
             If Not Int32.TryParse(txt自由４.Text, lngCode) OrElse lngCode = 0 Then
                 lbl自由名４.Text = Nothing
             Else
-                strName = fncGetSName(94, lngCode)
+                strName = fncGetSName(C_Main_自由4, lngCode)
                 If strName = Nothing Then
                     lbl自由名４.Text = gstrFreeCode(3) + "未登録"
                     mblnChk_Cancel = True
@@ -207,7 +207,7 @@ Partial Public Class mFrmLD1001
             If Not Int32.TryParse(txt自由５.Text, lngCode) OrElse lngCode = 0 Then
                 lbl自由名５.Text = Nothing
             Else
-                strName = fncGetSName(95, lngCode)
+                strName = fncGetSName(C_Main_自由5, lngCode)
                 If strName = Nothing Then
                     lbl自由名５.Text = gstrFreeCode(4) + "未登録"
                     mblnChk_Cancel = True
@@ -231,7 +231,7 @@ Partial Public Class mFrmLD1001
             If Not Int32.TryParse(txt自由６.Text, lngCode) OrElse lngCode = 0 Then
                 lbl自由名６.Text = Nothing
             Else
-                strName = fncGetSName(96, lngCode)
+                strName = fncGetSName(C_Main_自由6, lngCode)
                 If strName = Nothing Then
                     lbl自由名６.Text = gstrFreeCode(5) + "未登録"
                     mblnChk_Cancel = True
@@ -258,7 +258,7 @@ Partial Public Class mFrmLD1001
             If Not Int32.TryParse(txtご利用カード.Text, lngCode) OrElse lngCode = 0 Then
                 lblカード名.Text = Nothing
             Else
-                strName = fncGetSName(1, lngCode)
+                strName = fncGetSName(C_Main_カード, lngCode)
                 If strName = Nothing Then
                     lblカード名.Text = "未登録"
                     mblnChk_Cancel = True
@@ -291,43 +291,43 @@ Partial Public Class mFrmLD1001
         '登録日
         txt登録日.Text = Format(gobjCommDB.mintSYSDATE, "0000/00/00")
         '履歴コード
-        If Val(mudt項目Data(6).mstrNewSet) = 0 Then
+        If Val(mudt項目Data(C_履歴).mstrNewSet) = 0 Then
             ' With no default set, the history code copies the customer code, so the customer code
             ' must be filled before this runs.
             txt履歴コード.Text = txt顧客コード.Text
         Else
-            txt履歴コード.Text = Format(CLng(Val(mudt項目Data(6).mstrNewSet)), "#0")
+            txt履歴コード.Text = Format(CLng(Val(mudt項目Data(C_履歴).mstrNewSet)), "#0")
         End If
         '顧客名・属性
-        txt顧客名.Text = mudt項目Data(7).mstrNewSet.Trim
+        txt顧客名.Text = mudt項目Data(C_顧客名).mstrNewSet.Trim
         ' One default name fills all four name fields.
-        txt顧客名属性.Text = mudt項目Data(7).mstrNewSet.Trim
-        txt顧客名売掛.Text = mudt項目Data(7).mstrNewSet.Trim
-        txt顧客名その他.Text = mudt項目Data(7).mstrNewSet.Trim
+        txt顧客名属性.Text = mudt項目Data(C_顧客名).mstrNewSet.Trim
+        txt顧客名売掛.Text = mudt項目Data(C_顧客名).mstrNewSet.Trim
+        txt顧客名その他.Text = mudt項目Data(C_顧客名).mstrNewSet.Trim
         'カナ名
-        txtカナ名.Text = mudt項目Data(8).mstrNewSet.Trim
+        txtカナ名.Text = mudt項目Data(C_カナ).mstrNewSet.Trim
         '電話番号
-        txt電話番号.Text = mudt項目Data(9).mstrNewSet.Trim
+        txt電話番号.Text = mudt項目Data(C_電話番号).mstrNewSet.Trim
         'FAX番号
-        txtFAX番号.Text = mudt項目Data(10).mstrNewSet.Trim
+        txtFAX番号.Text = mudt項目Data(C_FAX番号).mstrNewSet.Trim
         '携帯番号
-        txt携帯番号.Text = mudt項目Data(11).mstrNewSet.Trim
+        txt携帯番号.Text = mudt項目Data(C_携帯番号).mstrNewSet.Trim
         'メールアドレス
-        txtメールアドレス.Text = mudt項目Data(12).mstrNewSet.Trim
-        txtメールアドレス１.Text = mudt項目Data(13).mstrNewSet.Trim
+        txtメールアドレス.Text = mudt項目Data(C_メール).mstrNewSet.Trim
+        txtメールアドレス１.Text = mudt項目Data(C_メール1).mstrNewSet.Trim
         '郵便番号
-        txt郵便番号.Text = mudt項目Data(14).mstrNewSet.Trim
+        txt郵便番号.Text = mudt項目Data(C_郵便番号).mstrNewSet.Trim
         '住所１
-        txt住所１.Text = mudt項目Data(15).mstrNewSet.Trim
+        txt住所１.Text = mudt項目Data(C_住所1).mstrNewSet.Trim
         '住所２
-        txt住所２.Text = mudt項目Data(16).mstrNewSet.Trim
+        txt住所２.Text = mudt項目Data(C_住所2).mstrNewSet.Trim
         '住所３
-        txt住所３.Text = mudt項目Data(17).mstrNewSet.Trim
+        txt住所３.Text = mudt項目Data(C_住所3).mstrNewSet.Trim
         '親番号
-        txt親番号.Text = Format(CLng(Val(mudt項目Data(18).mstrNewSet)), "#0")
+        txt親番号.Text = Format(CLng(Val(mudt項目Data(C_親番号).mstrNewSet)), "#0")
         ' Code labels are filled here directly. The LostFocus checks only run once the user leaves
         ' a field.
-        lbl親番号名.Text = fncGet顧客名(CLng(Val(mudt項目Data(18).mstrNewSet)))
+        lbl親番号名.Text = fncGet顧客名(CLng(Val(mudt項目Data(C_親番号).mstrNewSet)))
 
         '加入店舗
         txt加入店.Text = gintIni店舗.ToString
@@ -342,105 +342,105 @@ Partial Public Class mFrmLD1001
         txt入会日.Text = Format(gobjCommDB.mintSYSDATE, "0000/00/00")
 
         '紹介者
-        txt紹介者.Text = Format(CLng(Val(mudt項目Data(22).mstrNewSet)), "#0")
-        lbl紹介者名.Text = fncGet顧客名(CLng(Val(mudt項目Data(22).mstrNewSet)))
+        txt紹介者.Text = Format(CLng(Val(mudt項目Data(C_紹介者).mstrNewSet)), "#0")
+        lbl紹介者名.Text = fncGet顧客名(CLng(Val(mudt項目Data(C_紹介者).mstrNewSet)))
 
         '買上履歴集計
-        If Val(mudt項目Data(23).mstrNewSet) = 0 Then
+        If Val(mudt項目Data(C_買上集計).mstrNewSet) = 0 Then
             chk買上履歴集計.Checked = False
         Else
             chk買上履歴集計.Checked = True
         End If
         'DM送付
-        txtDM.Text = Format(mudt項目Data(24).mstrNewSet, "0")
+        txtDM.Text = Format(mudt項目Data(C_DM送付).mstrNewSet, "0")
         'e-メール送付
-        If Val(mudt項目Data(25).mstrNewSet) = 0 Then
+        If Val(mudt項目Data(C_メール送付).mstrNewSet) = 0 Then
             chkメール送付.Checked = False
         Else
             chkメール送付.Checked = True
         End If
         '生年月日
-        txt生年月日.Text = Format(CInt(Val(mudt項目Data(27).mstrNewSet)), "0000/00/00")
+        txt生年月日.Text = Format(CInt(Val(mudt項目Data(C_生年月日).mstrNewSet)), "0000/00/00")
         '性別
-        txt性別.Text = Format(CInt(Val(mudt項目Data(28).mstrNewSet)), "0")
+        txt性別.Text = Format(CInt(Val(mudt項目Data(C_性別).mstrNewSet)), "0")
         '婚/子/_
-        txt結婚.Text = Format(CInt(Val(mudt項目Data(29).mstrNewSet)), "0")
+        txt結婚.Text = Format(CInt(Val(mudt項目Data(C_結婚).mstrNewSet)), "0")
         '職業
-        txt職業.Text = Format(CLng(Val(mudt項目Data(30).mstrNewSet)), "#0")
+        txt職業.Text = Format(CLng(Val(mudt項目Data(C_職業).mstrNewSet)), "#0")
         ' Occupation has no lookup, so its label always starts empty.
         lbl職業名.Text = Nothing
         '地区
-        txt地区.Text = Format(CDec(Val(mudt項目Data(31).mstrNewSet)), "#0")
+        txt地区.Text = Format(CDec(Val(mudt項目Data(C_地区).mstrNewSet)), "#0")
         ' CInt throws OverflowException if the default is outside Int32 range, while the Format on
         ' the line above accepts it as Decimal.
-        lbl地区名.Text = fncGetSName(90, CInt(Val(mudt項目Data(31).mstrNewSet)))
+        lbl地区名.Text = fncGetSName(C_Main_地区, CInt(Val(mudt項目Data(C_地区).mstrNewSet)))
 
         'ランク
-        txtランク.Text = Format(CDec(Val(mudt項目Data(32).mstrNewSet)), "#0")
+        txtランク.Text = Format(CDec(Val(mudt項目Data(C_ランク).mstrNewSet)), "#0")
         '自由コード１
-        txt自由１.Text = Format(CDec(Val(mudt項目Data(33).mstrNewSet)), "#0")
+        txt自由１.Text = Format(CDec(Val(mudt項目Data(C_自由1).mstrNewSet)), "#0")
         ' Free codes 1 to 6 use defaults 33 to 38 and name lists 91 to 96 in the same order.
-        lbl自由名１.Text = fncGetSName(91, CInt(Val(mudt項目Data(33).mstrNewSet)))
+        lbl自由名１.Text = fncGetSName(C_Main_自由1, CInt(Val(mudt項目Data(C_自由1).mstrNewSet)))
         '自由コード２
-        txt自由２.Text = Format(CDec(Val(mudt項目Data(34).mstrNewSet)), "#0")
-        lbl自由名２.Text = fncGetSName(92, CInt(Val(mudt項目Data(34).mstrNewSet)))
+        txt自由２.Text = Format(CDec(Val(mudt項目Data(C_自由2).mstrNewSet)), "#0")
+        lbl自由名２.Text = fncGetSName(C_Main_自由2, CInt(Val(mudt項目Data(C_自由2).mstrNewSet)))
         '自由コード３
-        txt自由３.Text = Format(CDec(Val(mudt項目Data(35).mstrNewSet)), "#0")
-        lbl自由名３.Text = fncGetSName(93, CInt(Val(mudt項目Data(35).mstrNewSet)))
+        txt自由３.Text = Format(CDec(Val(mudt項目Data(C_自由3).mstrNewSet)), "#0")
+        lbl自由名３.Text = fncGetSName(C_Main_自由3, CInt(Val(mudt項目Data(C_自由3).mstrNewSet)))
         '自由コード４
-        txt自由４.Text = Format(CDec(Val(mudt項目Data(36).mstrNewSet)), "#0")
-        lbl自由名４.Text = fncGetSName(94, CInt(Val(mudt項目Data(36).mstrNewSet)))
+        txt自由４.Text = Format(CDec(Val(mudt項目Data(C_自由4).mstrNewSet)), "#0")
+        lbl自由名４.Text = fncGetSName(C_Main_自由4, CInt(Val(mudt項目Data(C_自由4).mstrNewSet)))
         '自由コード5
-        txt自由５.Text = Format(CDec(Val(mudt項目Data(37).mstrNewSet)), "#0")
-        lbl自由名５.Text = fncGetSName(95, CInt(Val(mudt項目Data(37).mstrNewSet)))
+        txt自由５.Text = Format(CDec(Val(mudt項目Data(C_自由5).mstrNewSet)), "#0")
+        lbl自由名５.Text = fncGetSName(C_Main_自由5, CInt(Val(mudt項目Data(C_自由5).mstrNewSet)))
         '自由コード6
-        txt自由６.Text = Format(CDec(Val(mudt項目Data(38).mstrNewSet)), "#0")
-        lbl自由名６.Text = fncGetSName(96, CInt(Val(mudt項目Data(38).mstrNewSet)))
+        txt自由６.Text = Format(CDec(Val(mudt項目Data(C_自由6).mstrNewSet)), "#0")
+        lbl自由名６.Text = fncGetSName(C_Main_自由6, CInt(Val(mudt項目Data(C_自由6).mstrNewSet)))
         '売掛区分
-        If Val(mudt項目Data(40).mstrNewSet) = 0 Then
+        If Val(mudt項目Data(C_売掛).mstrNewSet) = 0 Then
             chk売掛.Checked = False
         Else
             chk売掛.Checked = True
         End If
         '売掛親コード
-        txt売掛親コード.Text = Format(CLng(Val(mudt項目Data(41).mstrNewSet)), "#0")
+        txt売掛親コード.Text = Format(CLng(Val(mudt項目Data(C_売掛親コード).mstrNewSet)), "#0")
         ' A default of 0 still calls the lookup, so the label shows whatever fncGet顧客名 returns for
         ' code 0.
-        lbl売掛親名.Text = fncGet顧客名(CLng(Val(mudt項目Data(41).mstrNewSet)))
+        lbl売掛親名.Text = fncGet顧客名(CLng(Val(mudt項目Data(C_売掛親コード).mstrNewSet)))
         '売掛得意先コード
-        txt得意先.Text = Format(CInt(Val(mudt項目Data(42).mstrNewSet)), "#0")
+        txt得意先.Text = Format(CInt(Val(mudt項目Data(C_得意先).mstrNewSet)), "#0")
         '限度額
-        txt限度額.Text = Format(CDec(Val(mudt項目Data(43).mstrNewSet)), "###,##0")
+        txt限度額.Text = Format(CDec(Val(mudt項目Data(C_限度額).mstrNewSet)), "###,##0")
         '集金日１
-        txt締日１.Text = Format(CInt(Val(mudt項目Data(44).mstrNewSet)), "#0")
+        txt締日１.Text = Format(CInt(Val(mudt項目Data(C_締日1).mstrNewSet)), "#0")
         'サイト１
-        txtサイト１.Text = Format(CInt(Val(mudt項目Data(45).mstrNewSet)), "#0")
+        txtサイト１.Text = Format(CInt(Val(mudt項目Data(C_サイト1).mstrNewSet)), "#0")
         '集金日２
-        txt締日２.Text = Format(CInt(Val(mudt項目Data(46).mstrNewSet)), "#0")
+        txt締日２.Text = Format(CInt(Val(mudt項目Data(C_締日2).mstrNewSet)), "#0")
         'サイト２
-        txtサイト２.Text = Format(CInt(Val(mudt項目Data(47).mstrNewSet)), "#0")
+        txtサイト２.Text = Format(CInt(Val(mudt項目Data(C_サイト2).mstrNewSet)), "#0")
         '集金日３
-        txt締日３.Text = Format(CInt(Val(mudt項目Data(48).mstrNewSet)), "#0")
+        txt締日３.Text = Format(CInt(Val(mudt項目Data(C_締日3).mstrNewSet)), "#0")
         'サイト３
-        txtサイト３.Text = Format(CInt(Val(mudt項目Data(49).mstrNewSet)), "#0")
+        txtサイト３.Text = Format(CInt(Val(mudt項目Data(C_サイト3).mstrNewSet)), "#0")
         '集金日４
-        txt締日４.Text = Format(CInt(Val(mudt項目Data(50).mstrNewSet)), "#0")
+        txt締日４.Text = Format(CInt(Val(mudt項目Data(C_締日4).mstrNewSet)), "#0")
         'サイト４
-        txtサイト４.Text = Format(CInt(Val(mudt項目Data(51).mstrNewSet)), "#0")
+        txtサイト４.Text = Format(CInt(Val(mudt項目Data(C_サイト4).mstrNewSet)), "#0")
         '売価区分
-        txt売価区分.Text = Format(CInt(Val(mudt項目Data(53).mstrNewSet)), "0")
+        txt売価区分.Text = Format(CInt(Val(mudt項目Data(C_売価区分).mstrNewSet)), "0")
         '最終ﾎﾟｲﾝﾄ更新日
-        txt最終ﾎﾟｲﾝﾄ更新日.Text = Format(CInt(Val(mudt項目Data(54).mstrNewSet)), "0000/00/00")
+        txt最終ﾎﾟｲﾝﾄ更新日.Text = Format(CInt(Val(mudt項目Data(C_最終ポイント日).mstrNewSet)), "0000/00/00")
         '最終ﾎﾟｲﾝﾄ
-        txt最終ﾎﾟｲﾝﾄ.Text = Format(CInt(Val(mudt項目Data(55).mstrNewSet)), "###,##0")
+        txt最終ﾎﾟｲﾝﾄ.Text = Format(CInt(Val(mudt項目Data(C_最終ポイント).mstrNewSet)), "###,##0")
         '備考
-        txt備考.Text = mudt項目Data(56).mstrNewSet.Trim
+        txt備考.Text = mudt項目Data(C_備考).mstrNewSet.Trim
 
-        ' Card expiry is worked out only when adding (mint処理区分 = 1). Changing or deleting keeps
+        ' Card expiry is worked out only when adding (mint処理区分 = 新規). Changing or deleting keeps
         ' the stored value. An 8-digit yyyymmdd number formatted with "0000/00/00" gets slashes
         ' after the 4th and 6th digit, and "###,##0" turns 1234567 into "1,234,567" and 0 into
         ' "0".
-        If mint処理区分 = 1 Then
+        If mint処理区分 = 新規 Then
             'カード有効期限
             Dim objDate As Date = Nothing
             If Date.TryParse(txt入会日.Text, objDate) Then
@@ -461,7 +461,7 @@ Partial Public Class mFrmLD1001
 
         ' Recomputes expiry on every exit from the join date, but only when adding. If the text
         ' does not parse as a date, the old expiry stays.
-        If mint処理区分 = 1 Then
+        If mint処理区分 = 新規 Then
             'カード有効期限
             Dim objDate As Date = Nothing
             If Date.TryParse(txt入会日.Text, objDate) Then

@@ -78,7 +78,7 @@ Partial Public Class mFrmLD1001
 
 		' LDコード読込み
 		objJAN = gobj顧客JAN
-		If mint処理区分 = 7 Then
+		If mint処理区分 = 消去 Then
 			'処理フラグ( 7：合併前顧客移行 )
 			objJAN.mblnJAN_Check = False
 		Else
@@ -157,9 +157,9 @@ Partial Public Class mFrmLD1001
 		' Mode 0 becomes 2 when the customer exists. Mode 1 only accepts a code that is not on
 		' file, so a found customer is rejected and the code cleared.
 		Select Case mint処理区分
-			Case 0
-				mint処理区分 = 2
-			Case 1
+			Case フリー
+				mint処理区分 = 変更
+			Case 新規
 				'SELECT文
 				gobjCommDB.FncGET_MSG(122, 85)
 				mblnChk_Cancel = True
@@ -186,7 +186,7 @@ Partial Public Class mFrmLD1001
 		txt顧客コード.SelectionLength = 0
 		cmd検索.Enabled = False
 		Tab顧客.Enabled = True
-		Tab顧客.SelectedIndex = 0
+		Tab顧客.SelectedIndex = C_メインTab
 		Tab顧客.Focus()
 		mblnChk_Cancel = True
 		txt履歴コード.Enabled = True
@@ -199,31 +199,31 @@ Partial Public Class mFrmLD1001
 
 		Call sub処理区分画面設定()
 
-		Fkey(1) = False
-		Fkey(3) = True
+		Fkey(F終了) = False
+		Fkey(F中止) = True
 
-		Fkey(5) = False
-		Fkey(6) = False
-		Fkey(7) = True
-		Fkey(8) = True
-		Fkey(9) = True
-		Fkey(11) = False
-		Fkey(12) = True
-		Fkey(13) = False
-		Fkey(17) = False
-		Fkey(2) = False
+		Fkey(Fフリー) = False
+		Fkey(F新規) = False
+		Fkey(F変更) = True
+		Fkey(F削除) = True
+		Fkey(F出力) = True
+		Fkey(F検索) = False
+		Fkey(F実行) = True
+		Fkey(F担当) = False
+		Fkey(F設定) = False
+		Fkey(F採番) = False
 
 
 		If gint顧客店舗DM = 1 Then
 			'自店舗DMのみ
-			Fkey(23) = True
+			Fkey(F店舗ＤＭ) = True
 		End If
 
 		If gintPoint_ChgType = 1 Or gintPoint_ChgType = 2 Then
-			Fkey(22) = True
+			Fkey(Fﾎﾟｲﾝﾄ換算) = True
 		End If
 
-		Fkey(10) = True
+		Fkey(F詳細) = True
 
 		Call subFkey_Function()
 
@@ -236,9 +236,9 @@ Partial Public Class mFrmLD1001
 		' Mode 0 becomes 1 for a code that is not on file, and mode 1 keeps going. Every other
 		' mode needs an existing customer, so the code is rejected.
 		Select Case mint処理区分
-			Case 0
-				mint処理区分 = 1
-			Case 1
+			Case フリー
+				mint処理区分 = 新規
+			Case 新規
 			Case Else
 				'SELECT文
 				gobjCommDB.FncGET_MSG(122, 86)
@@ -261,7 +261,7 @@ Partial Public Class mFrmLD1001
 		txt顧客コード.SelectionLength = 0
 		cmd検索.Enabled = False
 		Tab顧客.Enabled = True
-		Tab顧客.SelectedIndex = 0
+		Tab顧客.SelectedIndex = C_メインTab
 		mblnChk_Cancel = True
 		txt履歴コード.Enabled = True
 		Call Tab顧客.Focus()
@@ -269,35 +269,35 @@ Partial Public Class mFrmLD1001
 
 		Call sub処理区分画面設定()
 
-		Fkey(1) = False
-		Fkey(3) = True
+		Fkey(F終了) = False
+		Fkey(F中止) = True
 
-		Fkey(5) = False
-		Fkey(6) = False
-		Fkey(7) = False
-		Fkey(8) = False
-		Fkey(9) = False
+		Fkey(Fフリー) = False
+		Fkey(F新規) = False
+		Fkey(F変更) = False
+		Fkey(F削除) = False
+		Fkey(F出力) = False
 
-		' Fkey(11) is enabled only when gintIkouSyori is nonzero, and its label is set before it
+		' Fkey(F検索) is enabled only when gintIkouSyori is nonzero, and its label is set before it
 		' is enabled.
 		If gintIkouSyori <> 0 Then
-			CntFP.mcntFPstrB_NAME(11) = "移行顧客"
-			Fkey(11) = True
+			CntFP.mcntFPstrB_NAME(F検索) = "移行顧客"
+			Fkey(F検索) = True
 			Call subFkey_Function()
 		End If
 
-		Fkey(12) = True
-		Fkey(13) = False
-		Fkey(17) = False
-		Fkey(2) = False
+		Fkey(F実行) = True
+		Fkey(F担当) = False
+		Fkey(F設定) = False
+		Fkey(F採番) = False
 
 
 		If gint顧客店舗DM = 1 Then
 			'自店舗DMのみ
-			Fkey(23) = True
+			Fkey(F店舗ＤＭ) = True
 		End If
 
-		Fkey(10) = True
+		Fkey(F詳細) = True
 
 		Call subFkey_Function()
 
@@ -378,7 +378,7 @@ Partial Public Class mFrmLD1001
 				If .mintCHIKU = 0 Then
 					lbl地区名.Text = Nothing
 				Else
-					lbl地区名.Text = fncGetSName(90, .mintCHIKU)
+					lbl地区名.Text = fncGetSName(C_Main_地区, .mintCHIKU)
 				End If
 
 				txtランク.Text = Format(.mintRANK, "#0")
@@ -388,7 +388,7 @@ Partial Public Class mFrmLD1001
 				If .mintSKUBN1 = 0 Then
 					lbl自由名１.Text = Nothing
 				Else
-					lbl自由名１.Text = fncGetSName(91, .mintSKUBN1)
+					lbl自由名１.Text = fncGetSName(C_Main_自由1, .mintSKUBN1)
 				End If
 
 				'自由２
@@ -396,7 +396,7 @@ Partial Public Class mFrmLD1001
 				If .mintSKUBN2 = 0 Then
 					lbl自由名２.Text = Nothing
 				Else
-					lbl自由名２.Text = fncGetSName(92, .mintSKUBN2)
+					lbl自由名２.Text = fncGetSName(C_Main_自由2, .mintSKUBN2)
 				End If
 
 				'自由３
@@ -404,7 +404,7 @@ Partial Public Class mFrmLD1001
 				If .mintSKUBN3 = 0 Then
 					lbl自由名３.Text = Nothing
 				Else
-					lbl自由名３.Text = fncGetSName(93, .mintSKUBN3)
+					lbl自由名３.Text = fncGetSName(C_Main_自由3, .mintSKUBN3)
 				End If
 
 				'自由４
@@ -412,7 +412,7 @@ Partial Public Class mFrmLD1001
 				If .mintSKUBN4 = 0 Then
 					lbl自由名４.Text = Nothing
 				Else
-					lbl自由名４.Text = fncGetSName(94, .mintSKUBN4)
+					lbl自由名４.Text = fncGetSName(C_Main_自由4, .mintSKUBN4)
 				End If
 
 
@@ -421,7 +421,7 @@ Partial Public Class mFrmLD1001
 				If .mintSKUBN5 = 0 Then
 					lbl自由名５.Text = Nothing
 				Else
-					lbl自由名５.Text = fncGetSName(95, .mintSKUBN5)
+					lbl自由名５.Text = fncGetSName(C_Main_自由5, .mintSKUBN5)
 				End If
 
 				'自由６
@@ -429,7 +429,7 @@ Partial Public Class mFrmLD1001
 				If .mintSKUBN6 = 0 Then
 					lbl自由名６.Text = Nothing
 				Else
-					lbl自由名６.Text = fncGetSName(96, .mintSKUBN6)
+					lbl自由名６.Text = fncGetSName(C_Main_自由6, .mintSKUBN6)
 				End If
 
 				txt顧客名売掛.Text = .mstrNM.Trim
@@ -488,7 +488,7 @@ Partial Public Class mFrmLD1001
 
 				If gobjKmf.mbln有効(57) Then
 					txtご利用カード.Text = Format(.mintMyCard, "##0")
-					lblカード名.Text = fncGetSName(1, .mintMyCard)
+					lblカード名.Text = fncGetSName(C_Main_カード, .mintMyCard)
 				End If
 
 				txtRTEL.Text = Trim(.mstrRTEL)
@@ -587,7 +587,7 @@ Partial Public Class mFrmLD1001
 						strBuff = "郵便番号は未登録です。"
 						MsgBox(strBuff, MsgBoxStyle.OkOnly, "エラー")
 
-						Fkey(15) = True
+						Fkey(F郵便) = True
 						Call subFkey_Function()
 
 					End If
@@ -652,7 +652,7 @@ Partial Public Class mFrmLD1001
 						strBuff = "rzipは未登録です。"
 						MsgBox(strBuff, MsgBoxStyle.OkOnly, "エラー")
 
-						Fkey(15) = True
+						Fkey(F郵便) = True
 						Call subFkey_Function()
 
 					End If
