@@ -52,10 +52,10 @@ Public Class FrmLD1101_詳細
     End Sub
 
     Private Sub FrmLD1001_詳細_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        ' Key codes 112 to 123 are F1 to F12, so subtracting 111 gives the key number 1 to 12. For
-        ' example, F12 (123) gives 12, which matches F実行.
-        If e.KeyCode >= 112 And e.KeyCode <= 123 Then
-            CntFP.cntFkey_Down_Chk(e.KeyCode - 111)
+        ' Keys.F1 to Keys.F12 are consecutive, so the key number runs from 1 to 12. For example,
+        ' F12 gives 12, which matches F実行.
+        If e.KeyCode >= Keys.F1 And e.KeyCode <= Keys.F12 Then
+            CntFP.cntFkey_Down_Chk(e.KeyCode - Keys.F1 + 1)
         End If
     End Sub
 

@@ -306,7 +306,7 @@ Partial Public Class mFrmLD1001
                 Call sub顧客ポイント履歴(0, .mudtKMF(0).mintPOINT)
                 ' The return value comes from the send step, so a customer saved but not sent
                 ' reports False.
-                fnc新規登録処理 = .Fnc送信顧客ファイル処理_CCD(1)
+                fnc新規登録処理 = .Fnc送信顧客ファイル処理_CCD(Enm送信データKind.通信_追加)
             Else
                 fnc新規登録処理 = False
             End If
